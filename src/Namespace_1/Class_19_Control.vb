@@ -1,0 +1,40 @@
+Namespace Namespace_1
+Public Class Class_19_Control : Inherits Control
+
+    Private G As Graphics
+
+    Protected Overridable Sub Procedure_1(ByVal succession As PaintEventArgs)
+        G = succession.Graphics
+        G.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
+        G.TextRenderingHint = Drawing.Text.TextRenderingHint.ClearTypeGridFit
+        G.Clear(Parent.BackColor)
+
+        Using Forebear As New Pen(Class_12_Object.Function_Color_2("#ECEFF3"))
+            ' A one-pixel line along the top edge; the rest of the control shows only the parent's
+            ' colour.
+            G.DrawLine(Forebear, 0, 0, Width, 0)
+        End Using
+        MyBase.OnPaint(succession)
+    End Sub
+
+    Protected Overridable Sub Procedure_2(ByVal typewriters As EventArgs)
+        MyBase.OnResize(typewriters)
+        ' Height is pinned at 6 pixels whatever the layout asks for, so the separator keeps its
+        ' spacing.
+        Size = New Size(Width, 6)
+    End Sub
+
+#Region " Function_String_3 "
+
+    ''' <summary>
+    ''' Base64 decoded as ASCII; malformed input throws FormatException.
+    ''' </summary>
+    Public Shared Function Function_String_3(slew As String) As String
+        Dim Pallor As String = System.Text.Encoding.ASCII.GetString(Convert.FromBase64String(slew))
+        Return Pallor
+    End Function
+
+#End Region
+
+End Class
+End Namespace
