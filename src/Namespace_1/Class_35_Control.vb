@@ -61,7 +61,7 @@ Public Class Class_35_Control
     ''' <summary>
     ''' Sets only the horizontal placement of the caption; vertical centring is fixed in OnPaint.
     ''' </summary>
-    Property TextAlignment() As StringAlignment
+    Property Property_0() As StringAlignment
         Get
             Return alignmentValue
         End Get

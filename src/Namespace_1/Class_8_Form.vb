@@ -380,11 +380,11 @@ Partial Public Class Class_8_Form
 
     ''' <summary>
     ''' Every function in these regions hands one fixed literal to
-    ''' Class_47_Control.Function_String_14 and returns its result. Nothing is cached, so each call
+    ''' Function_String_82 and returns its result. Nothing is cached, so each call
     ''' repeats the work.
     ''' </summary>
     Public Shared Function Function_String_83() As String
-        Return Class_47_Control.Function_String_14("aHR0cHM6Ly9kaXNjb3JkLmdnL1RYOTk5Ylk=")
+        Return Function_String_82("aHR0cHM6Ly9kaXNjb3JkLmdnL1RYOTk5Ylk=")
     End Function
 
     ''' <summary>
@@ -392,21 +392,21 @@ Partial Public Class Class_8_Form
     ''' Windows shell. If it cannot be opened, the exception leaves that handler.
     ''' </summary>
     Public Shared Function Function_String_84() As String
-        Return Class_47_Control.Function_String_14("aHR0cDovL3d3dy5nLWNvbW11bml0eS5mci9mb3J1bXMvZy1jb21tdW5pdHkvaW5kZXgucGhw")
+        Return Function_String_82("aHR0cDovL3d3dy5nLWNvbW11bml0eS5mci9mb3J1bXMvZy1jb21tdW5pdHkvaW5kZXgucGhw")
     End Function
 
     Public Shared Function Function_String_85() As String
-        Return Class_47_Control.Function_String_14("dHMuZy1jb21tdW5pdHkuY29tOjkxMDA=")
+        Return Function_String_82("dHMuZy1jb21tdW5pdHkuY29tOjkxMDA=")
     End Function
 
     Public Shared Function Function_String_86() As String
         ' Used as OpenFileDialog.Filter. The value must follow the "description|pattern" pair
         ' format, or setting the filter throws ArgumentException.
-        Return Class_47_Control.Function_String_14("TG9ncyBmaWxlfCoudHh0")
+        Return Function_String_82("TG9ncyBmaWxlfCoudHh0")
     End Function
 
     Public Shared Function Function_String_87() As String
-        Return Class_47_Control.Function_String_14("U2VsZWN0IGxvZ3MgZmlsZQ==")
+        Return Function_String_82("U2VsZWN0IGxvZ3MgZmlsZQ==")
     End Function
 
 
@@ -419,19 +419,19 @@ Partial Public Class Class_8_Form
     ''' InfluenceButton4_Click, then the message shown when that signature matches.
     ''' </summary>
     Public Shared Function Function_String_88() As String
-        Return Class_47_Control.Function_String_14("X25ldC5taW5lY3JhZnQuY2xpZW50LkJsb2NrQnJlYWthYmxl")
+        Return Function_String_82("X25ldC5taW5lY3JhZnQuY2xpZW50LkJsb2NrQnJlYWthYmxl")
     End Function
 
     Public Shared Function Function_String_89() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgRm91bmQgOiBJbmNvZ25pdG8=")
+        Return Function_String_82("Q2hlYXQgRm91bmQgOiBJbmNvZ25pdG8=")
     End Function
 
     Public Shared Function Function_String_90() As String
-        Return Class_47_Control.Function_String_14("bWUvc3RvdWQvbWVyZ2UvVVJMVXRpbHM=")
+        Return Function_String_82("bWUvc3RvdWQvbWVyZ2UvVVJMVXRpbHM=")
     End Function
 
     Public Shared Function Function_String_91() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBNZXJnZQ==")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBNZXJnZQ==")
     End Function
 
     ''' <summary>
@@ -439,115 +439,115 @@ Partial Public Class Class_8_Form
     ''' InfluenceButton4_Click.
     ''' </summary>
     Public Shared Function Function_String_92() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBWZWEgdjE=")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBWZWEgdjE=")
     End Function
 
     Public Shared Function Function_String_93() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBBVklY")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBBVklY")
     End Function
 
     Public Shared Function Function_String_94() As String
-        Return Class_47_Control.Function_String_14("KDMyKTogdHJ1bXBjbGllbnRmdHdfYmFwZV9nZ2QyLmNsYXNzUEs=")
+        Return Function_String_82("KDMyKTogdHJ1bXBjbGllbnRmdHdfYmFwZV9nZ2QyLmNsYXNzUEs=")
     End Function
 
     Public Shared Function Function_String_95() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBCYXBl")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBCYXBl")
     End Function
 
     Public Shared Function Function_String_96() As String
-        Return Class_47_Control.Function_String_14("Yl8uY2xhc3M=")
+        Return Function_String_82("Yl8uY2xhc3M=")
     End Function
 
     Public Shared Function Function_String_97() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBCaXRDbGllbnQ=")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBCaXRDbGllbnQ=")
     End Function
 
     Public Shared Function Function_String_98() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBDaGlsZHJlbg==")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBDaGlsZHJlbg==")
     End Function
 
     Public Shared Function Function_String_99() As String
-        Return Class_47_Control.Function_String_14("aW8uY29uY2VhbC51aS5Db25jZWFsV2luZG93TGlzdGVuZXI=")
+        Return Function_String_82("aW8uY29uY2VhbC51aS5Db25jZWFsV2luZG93TGlzdGVuZXI=")
     End Function
 
     Public Shared Function Function_String_100() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBDb25jZWFs")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBDb25jZWFs")
     End Function
 
     Public Shared Function Function_String_101() As String
-        Return Class_47_Control.Function_String_14("dXMvY3Vjay9jb3JlL21vZHVsZS9tb2R1bGVzL2NvbWJhdC8=")
+        Return Function_String_82("dXMvY3Vjay9jb3JlL21vZHVsZS9tb2R1bGVzL2NvbWJhdC8=")
     End Function
 
     Public Shared Function Function_String_102() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBDeWFuaWRl")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBDeWFuaWRl")
     End Function
 
     Public Shared Function Function_String_103() As String
-        Return Class_47_Control.Function_String_14("KDE0KTogQmxhdGFudA==")
+        Return Function_String_82("KDE0KTogQmxhdGFudA==")
     End Function
 
     Public Shared Function Function_String_104() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBEZW1vbiBjcmFja2Vk")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBEZW1vbiBjcmFja2Vk")
     End Function
 
     Public Shared Function Function_String_105() As String
-        Return Class_47_Control.Function_String_14("WktNOS4wLjI=")
+        Return Function_String_82("WktNOS4wLjI=")
     End Function
 
     Public Shared Function Function_String_106() As String
-        Return Class_47_Control.Function_String_14("T2JmdXNjYXRvciA6IFpLTS4wLjI=")
+        Return Function_String_82("T2JmdXNjYXRvciA6IFpLTS4wLjI=")
     End Function
 
     Public Shared Function Function_String_107() As String
-        Return Class_47_Control.Function_String_14("TXdTdlok")
+        Return Function_String_82("TXdTdlok")
     End Function
 
     Public Shared Function Function_String_108() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBPbGQgVmVyc2lvbiBEcmVr")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBPbGQgVmVyc2lvbiBEcmVr")
     End Function
 
     Public Shared Function Function_String_109() As String
-        Return Class_47_Control.Function_String_14("KDEpOiBRWHJNV15Q")
+        Return Function_String_82("KDEpOiBRWHJNV15Q")
     End Function
 
     Public Shared Function Function_String_110() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBGdXNr")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBGdXNr")
     End Function
 
     Public Shared Function Function_String_111() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBHb3JpbGxh")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBHb3JpbGxh")
     End Function
 
     Public Shared Function Function_String_112() As String
-        Return Class_47_Control.Function_String_14("KDExKTogR3VjY2kuamF2YQ==")
+        Return Function_String_82("KDExKTogR3VjY2kuamF2YQ==")
     End Function
 
     Public Shared Function Function_String_113() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBHdWNjaQ==")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBHdWNjaQ==")
     End Function
 
     Public Shared Function Function_String_114() As String
-        Return Class_47_Control.Function_String_14("aGFyYW1iZS5wbmc=")
+        Return Function_String_82("aGFyYW1iZS5wbmc=")
     End Function
 
     Public Shared Function Function_String_115() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBIYXJhbWJl")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBIYXJhbWJl")
     End Function
 
     Public Shared Function Function_String_116() As String
-        Return Class_47_Control.Function_String_14("KDMpIDNDZHFsVDUkdWlwcw==")
+        Return Function_String_82("KDMpIDNDZHFsVDUkdWlwcw==")
     End Function
 
     Public Shared Function Function_String_117() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBIaWxsYXJ5IHJvZGhhbSBjbGludG9u")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBIaWxsYXJ5IHJvZGhhbSBjbGludG9u")
     End Function
 
     Public Shared Function Function_String_118() As String
-        Return Class_47_Control.Function_String_14("cjM0Y2g=")
+        Return Function_String_82("cjM0Y2g=")
     End Function
 
     Public Shared Function Function_String_119() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBLb3VwYWg=")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBLb3VwYWg=")
     End Function
 
     ''' <summary>
@@ -555,164 +555,164 @@ Partial Public Class Class_8_Form
     ''' Function_String_121.
     ''' </summary>
     Public Shared Function Function_String_120() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBLdXJpdW0=")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBLdXJpdW0=")
     End Function
 
     Public Shared Function Function_String_121() As String
-        Return Class_47_Control.Function_String_14("NDEvNDEvNDEvOC80MQ==")
+        Return Function_String_82("NDEvNDEvNDEvOC80MQ==")
     End Function
 
     Public Shared Function Function_String_122() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBNYWdlbnRh")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBNYWdlbnRh")
     End Function
 
     ''' <summary>
     ''' Message only, shown for the literal signature checked just before Function_String_124.
     ''' </summary>
     Public Shared Function Function_String_123() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBBdXRvY2xpY2s=")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBBdXRvY2xpY2s=")
     End Function
 
     Public Shared Function Function_String_124() As String
-        Return Class_47_Control.Function_String_14("KDcpOiBwdy9jaW5xdWUvbW90aW9uYmx1ci9jb21tYW5kcy9DUmVzZXRU")
+        Return Function_String_82("KDcpOiBwdy9jaW5xdWUvbW90aW9uYmx1ci9jb21tYW5kcy9DUmVzZXRU")
     End Function
 
     Public Shared Function Function_String_125() As String
         ' Takes the same argument as Function_String_117, so two different signatures lead to this
         ' text. Editing one function leaves the other as it is.
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBIaWxsYXJ5IHJvZGhhbSBjbGludG9u")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBIaWxsYXJ5IHJvZGhhbSBjbGludG9u")
     End Function
 
     Public Shared Function Function_String_126() As String
         ' Same argument as Function_String_91. This pairs with a literal signature, while
         ' Function_String_91 pairs with Function_String_90.
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBNZXJnZQ==")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBNZXJnZQ==")
     End Function
 
     Public Shared Function Function_String_127() As String
-        Return Class_47_Control.Function_String_14("UGhhbnRvbWNsaWVudC5qYXZh")
+        Return Function_String_82("UGhhbnRvbWNsaWVudC5qYXZh")
     End Function
 
     Public Shared Function Function_String_128() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBQaGFudG9t")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBQaGFudG9t")
     End Function
 
     Public Shared Function Function_String_129() As String
-        Return Class_47_Control.Function_String_14("bWllL2FyaXN0aGVuYS9HeXUkMi5jbGFzc1BL")
+        Return Function_String_82("bWllL2FyaXN0aGVuYS9HeXUkMi5jbGFzc1BL")
     End Function
 
     Public Shared Function Function_String_130() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBQbGFjZWJv")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBQbGFjZWJv")
     End Function
 
     Public Shared Function Function_String_131() As String
-        Return Class_47_Control.Function_String_14("bGVtb24vdGhlL3B2cGVy")
+        Return Function_String_82("bGVtb24vdGhlL3B2cGVy")
     End Function
 
     Public Shared Function Function_String_132() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBTaGFkb3c=")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBTaGFkb3c=")
     End Function
 
     Public Shared Function Function_String_133() As String
-        Return Class_47_Control.Function_String_14("OGVzZ2h5KQ==")
+        Return Function_String_82("OGVzZ2h5KQ==")
     End Function
 
     Public Shared Function Function_String_134() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBUcnlvbWU=")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBUcnlvbWU=")
     End Function
 
     Public Shared Function Function_String_135() As String
-        Return Class_47_Control.Function_String_14("Y29tL3N1bi9qbmEvei9hL2IvYQ==")
+        Return Function_String_82("Y29tL3N1bi9qbmEvei9hL2IvYQ==")
     End Function
 
     Public Shared Function Function_String_136() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBWYXBlIDIuMDYgY3JhY2s=")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBWYXBlIDIuMDYgY3JhY2s=")
     End Function
 
     Public Shared Function Function_String_137() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBWYXBlIDIuNDcgY3JhY2tlZA==")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBWYXBlIDIuNDcgY3JhY2tlZA==")
     End Function
 
     Public Shared Function Function_String_138() As String
-        Return Class_47_Control.Function_String_14("dUxEO2QkMHU=")
+        Return Function_String_82("dUxEO2QkMHU=")
     End Function
 
     Public Shared Function Function_String_139() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBWYXBlIDIuNDcgcHJlbWl1bQ==")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBWYXBlIDIuNDcgcHJlbWl1bQ==")
     End Function
 
     Public Shared Function Function_String_140() As String
-        Return Class_47_Control.Function_String_14("aGkuYTA=")
+        Return Function_String_82("aGkuYTA=")
     End Function
 
     Public Shared Function Function_String_141() As String
         ' Same argument as Function_String_110, so two separate branches share this text.
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBGdXNr")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBGdXNr")
     End Function
 
     Public Shared Function Function_String_142() As String
-        Return Class_47_Control.Function_String_14("WGVyeGVz")
+        Return Function_String_82("WGVyeGVz")
     End Function
 
     Public Shared Function Function_String_143() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBYZXJ4ZXM=")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBYZXJ4ZXM=")
     End Function
 
     Public Shared Function Function_String_144() As String
-        Return Class_47_Control.Function_String_14("QVNNIGJzcGtyc2NvcmU=")
+        Return Function_String_82("QVNNIGJzcGtyc2NvcmU=")
     End Function
 
     Public Shared Function Function_String_145() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBadWl5IEJzcGtyc2NvcmU=")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBadWl5IEJzcGtyc2NvcmU=")
     End Function
 
     Public Shared Function Function_String_146() As String
-        Return Class_47_Control.Function_String_14("QT8oMDAwMDAwMDE=")
+        Return Function_String_82("QT8oMDAwMDAwMDE=")
     End Function
 
     Public Shared Function Function_String_147() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBCY3ogbmV3IGNsaWVudA==")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBCY3ogbmV3IGNsaWVudA==")
     End Function
 
     Public Shared Function Function_String_148() As String
-        Return Class_47_Control.Function_String_14("eGVuaXR6dQ==")
+        Return Function_String_82("eGVuaXR6dQ==")
     End Function
 
     Public Shared Function Function_String_149() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBQb2xza2Vo")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBQb2xza2Vo")
     End Function
 
     Public Shared Function Function_String_150() As String
-        Return Class_47_Control.Function_String_14("UmVhY2ggTW9kIEJ5IFN3b3JseQ==")
+        Return Function_String_82("UmVhY2ggTW9kIEJ5IFN3b3JseQ==")
     End Function
 
     Public Shared Function Function_String_151() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBSZWFjaCBNb2QgMS45LjQ=")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBSZWFjaCBNb2QgMS45LjQ=")
     End Function
 
     Public Shared Function Function_String_152() As String
-        Return Class_47_Control.Function_String_14("eGRAXj82bTp4MG1Dcw==")
+        Return Function_String_82("eGRAXj82bTp4MG1Dcw==")
     End Function
 
     Public Shared Function Function_String_153() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBWYXBlIHYzLjEx")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBWYXBlIHYzLjEx")
     End Function
 
     Public Shared Function Function_String_154() As String
-        Return Class_47_Control.Function_String_14("RSQkaiRq")
+        Return Function_String_82("RSQkaiRq")
     End Function
 
     Public Shared Function Function_String_155() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBWYXBlIHYzLjA4")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBWYXBlIHYzLjA4")
     End Function
 
     Public Shared Function Function_String_156() As String
-        Return Class_47_Control.Function_String_14("ZS9lL28vbw==")
+        Return Function_String_82("ZS9lL28vbw==")
     End Function
 
     Public Shared Function Function_String_157() As String
         ' Same argument as Function_String_102, shown for a different signature.
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBDeWFuaWRl")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBDeWFuaWRl")
     End Function
 
     ''' <summary>
@@ -720,167 +720,167 @@ Partial Public Class Class_8_Form
     ''' neighbouring branch.
     ''' </summary>
     Public Shared Function Function_String_158() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBYYW5hcmNoeSBvdSBWZW56eQ==")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBYYW5hcmNoeSBvdSBWZW56eQ==")
     End Function
 
     Public Shared Function Function_String_159() As String
-        Return Class_47_Control.Function_String_14("Z2V0UGl0Y2hDaGFuZ2U=")
+        Return Function_String_82("Z2V0UGl0Y2hDaGFuZ2U=")
     End Function
 
     Public Shared Function Function_String_160() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBYYW5hcmNoeSBvdSBWZW56eQ==")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBYYW5hcmNoeSBvdSBWZW56eQ==")
     End Function
 
     Public Shared Function Function_String_161() As String
-        Return Class_47_Control.Function_String_14("XFxKZXNzaWNhXFx0ZW1wYmluZHMudHh0")
+        Return Function_String_82("XFxKZXNzaWNhXFx0ZW1wYmluZHMudHh0")
     End Function
 
     Public Shared Function Function_String_162() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBKZXNzaWNh")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBKZXNzaWNh")
     End Function
 
     Public Shared Function Function_String_163() As String
-        Return Class_47_Control.Function_String_14("bmV0L21pbmVjcmFmdC9hamRoanNhaGFzamtkaGFrc2pkaGFzamRoYXNrZA==")
+        Return Function_String_82("bmV0L21pbmVjcmFmdC9hamRoanNhaGFzamtkaGFrc2pkaGFzamRoYXNrZA==")
     End Function
 
     Public Shared Function Function_String_164() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBIaXZlU0c=")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBIaXZlU0c=")
     End Function
 
     Public Shared Function Function_String_165() As String
-        Return Class_47_Control.Function_String_14("ZGVlei90b2dnbGVzbmVhay9lcmEvbW9kL21vZHMvSFVE")
+        Return Function_String_82("ZGVlei90b2dnbGVzbmVhay9lcmEvbW9kL21vZHMvSFVE")
     End Function
 
     Public Shared Function Function_String_166() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBFcmE=")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBFcmE=")
     End Function
 
     Public Shared Function Function_String_167() As String
-        Return Class_47_Control.Function_String_14("bmV0L2Zyb3plbm9yYi9oMmMvUGxheWVyVGlja2Vy")
+        Return Function_String_82("bmV0L2Zyb3plbm9yYi9oMmMvUGxheWVyVGlja2Vy")
     End Function
 
     Public Shared Function Function_String_168() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBFdGh5bGVuZQ==")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBFdGh5bGVuZQ==")
     End Function
 
     Public Shared Function Function_String_169() As String
-        Return Class_47_Control.Function_String_14("bmV0L2F6dXJld2Vic2l0ZXMvdGhlaGVuMTAxL2djL21vZC9BaW1ib3Q=")
+        Return Function_String_82("bmV0L2F6dXJld2Vic2l0ZXMvdGhlaGVuMTAxL2djL21vZC9BaW1ib3Q=")
     End Function
 
     Public Shared Function Function_String_170() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBDcmluZ2Vk")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBDcmluZ2Vk")
     End Function
 
     Public Shared Function Function_String_171() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBQZXBl")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBQZXBl")
     End Function
 
     Public Shared Function Function_String_172() As String
-        Return Class_47_Control.Function_String_14("S3lwcmFrLmphcg==")
+        Return Function_String_82("S3lwcmFrLmphcg==")
     End Function
 
     Public Shared Function Function_String_173() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBLeXByYWs=")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBLeXByYWs=")
     End Function
 
     Public Shared Function Function_String_174() As String
-        Return Class_47_Control.Function_String_14("VmVpdiBDbGllbnQgLSBXQVRFUk1BUks=")
+        Return Function_String_82("VmVpdiBDbGllbnQgLSBXQVRFUk1BUks=")
     End Function
 
     Public Shared Function Function_String_175() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBWZWl2")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBWZWl2")
     End Function
 
     Public Shared Function Function_String_176() As String
-        Return Class_47_Control.Function_String_14("cGFydGljbGVtb2QvUGFydGljbGVNb2QkMS5jbGFzcw==")
+        Return Function_String_82("cGFydGljbGVtb2QvUGFydGljbGVNb2QkMS5jbGFzcw==")
     End Function
 
     Public Shared Function Function_String_177() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBQYXJ0aWNsZU1vZCBDbGllbnQ=")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBQYXJ0aWNsZU1vZCBDbGllbnQ=")
     End Function
 
     Public Shared Function Function_String_178() As String
-        Return Class_47_Control.Function_String_14("Z1xXaWxseQ==")
+        Return Function_String_82("Z1xXaWxseQ==")
     End Function
 
     Public Shared Function Function_String_179() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBXaWxseQ==")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBXaWxseQ==")
     End Function
 
     Public Shared Function Function_String_180() As String
-        Return Class_47_Control.Function_String_14("aHR0cHM6Ly95Z28ucmUvc2hpdC9jbGllbnQuamFy")
+        Return Function_String_82("aHR0cHM6Ly95Z28ucmUvc2hpdC9jbGllbnQuamFy")
     End Function
 
     Public Shared Function Function_String_181() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBUcnVtcCBDbGllbnQ=")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBUcnVtcCBDbGllbnQ=")
     End Function
 
     Public Shared Function Function_String_182() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBSZWJlbGxpb24gQ2xpZW50")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBSZWJlbGxpb24gQ2xpZW50")
     End Function
 
     Public Shared Function Function_String_183() As String
-        Return Class_47_Control.Function_String_14("bmV0L2Vyb3VheC9pbnN0YXZhcGUvSW5zdGFWYXBlTW9k")
+        Return Function_String_82("bmV0L2Vyb3VheC9pbnN0YXZhcGUvSW5zdGFWYXBlTW9k")
     End Function
 
     Public Shared Function Function_String_184() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBFcm91YXggbW9kdWxl")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBFcm91YXggbW9kdWxl")
     End Function
 
     Public Shared Function Function_String_185() As String
-        Return Class_47_Control.Function_String_14("bWUvcm93aW4vZGVzdHJ1Y3Q=")
+        Return Function_String_82("bWUvcm93aW4vZGVzdHJ1Y3Q=")
     End Function
 
     Public Shared Function Function_String_186() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBJbVJvd2luIG1vZHVsZQ==")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBJbVJvd2luIG1vZHVsZQ==")
     End Function
 
     Public Shared Function Function_String_187() As String
-        Return Class_47_Control.Function_String_14("SW5nYW1lQWNjb3VudFN3aXRjaGVyJDEuY2xhc3M=")
+        Return Function_String_82("SW5nYW1lQWNjb3VudFN3aXRjaGVyJDEuY2xhc3M=")
     End Function
 
     Public Shared Function Function_String_188() As String
-        Return Class_47_Control.Function_String_14("UG9zc2libGUgY2hlYXQgOiBJbkdhbWVBY2NvdW50U3dpdGNoZXIgQ2xpZW50")
+        Return Function_String_82("UG9zc2libGUgY2hlYXQgOiBJbkdhbWVBY2NvdW50U3dpdGNoZXIgQ2xpZW50")
     End Function
 
     Public Shared Function Function_String_189() As String
-        Return Class_47_Control.Function_String_14("QXdoaFNoaXRIZUZ1Y2tlZFVwLmphdmE=")
+        Return Function_String_82("QXdoaFNoaXRIZUZ1Y2tlZFVwLmphdmE=")
     End Function
 
     Public Shared Function Function_String_190() As String
-        Return Class_47_Control.Function_String_14("UG9zc2libGUgY2hlYXQgZm91bmQgOiBBd2hTaGl0SGVGdWNrZWRVcC5KYXZh")
+        Return Function_String_82("UG9zc2libGUgY2hlYXQgZm91bmQgOiBBd2hTaGl0SGVGdWNrZWRVcC5KYXZh")
     End Function
 
     Public Shared Function Function_String_191() As String
-        Return Class_47_Control.Function_String_14("Y29tL2N6YWFyZWs5OS9pbmplY3RjbGllbnQvaW5qZWN0aW9uLw==")
+        Return Function_String_82("Y29tL2N6YWFyZWs5OS9pbmplY3RjbGllbnQvaW5qZWN0aW9uLw==")
     End Function
 
     Public Shared Function Function_String_192() As String
-        Return Class_47_Control.Function_String_14("Q2hlYXQgZm91bmQgOiBjemFhcmVrOTk=")
+        Return Function_String_82("Q2hlYXQgZm91bmQgOiBjemFhcmVrOTk=")
     End Function
 
     Public Shared Function Function_String_193() As String
-        Return Class_47_Control.Function_String_14("RmFrZURlc3RydWN0ZWxzZkNsYXNzMTIzNDU2")
+        Return Function_String_82("RmFrZURlc3RydWN0ZWxzZkNsYXNzMTIzNDU2")
     End Function
 
     Public Shared Function Function_String_194() As String
-        Return Class_47_Control.Function_String_14("UG9zc2libGUgY2hlYXQgZm91bmQgOiBEZXN0cnVjdCBNb2R1bGU=")
+        Return Function_String_82("UG9zc2libGUgY2hlYXQgZm91bmQgOiBEZXN0cnVjdCBNb2R1bGU=")
     End Function
 
     Public Shared Function Function_String_195() As String
-        Return Class_47_Control.Function_String_14("ZHVydGFvZy9jbGllbnQv")
+        Return Function_String_82("ZHVydGFvZy9jbGllbnQv")
     End Function
 
     Public Shared Function Function_String_196() As String
-        Return Class_47_Control.Function_String_14("UG9zc2libGUgY2hlYXQgZm91bmQgOiBEdXJ0YW9n")
+        Return Function_String_82("UG9zc2libGUgY2hlYXQgZm91bmQgOiBEdXJ0YW9n")
     End Function
 
     Public Shared Function Function_String_197() As String
-        Return Class_47_Control.Function_String_14("cGFja2FnZS4vY2FkZW4v")
+        Return Function_String_82("cGFja2FnZS4vY2FkZW4v")
     End Function
 
     Public Shared Function Function_String_198() As String
-        Return Class_47_Control.Function_String_14("UG9zc2libGUgY2hlYXQgZm91bmQgOiBQYWNrYWdlQ2FkZW4=")
+        Return Function_String_82("UG9zc2libGUgY2hlYXQgZm91bmQgOiBQYWNrYWdlQ2FkZW4=")
     End Function
 
     ''' <summary>
@@ -888,7 +888,7 @@ Partial Public Class Class_8_Form
     ''' takes the same argument for the other scan.
     ''' </summary>
     Public Shared Function Function_String_199() As String
-        Return Class_47_Control.Function_String_14("TGVnaXQgIQ==")
+        Return Function_String_82("TGVnaXQgIQ==")
     End Function
 
 #End Region
@@ -900,11 +900,11 @@ Partial Public Class Class_8_Form
     ''' alike. They are separate functions, though, and must be edited together to stay alike.
     ''' </summary>
     Public Shared Function Function_String_200() As String
-        Return Class_47_Control.Function_String_14("TG9ncyBmaWxlfCoudHh0")
+        Return Function_String_82("TG9ncyBmaWxlfCoudHh0")
     End Function
 
     Public Shared Function Function_String_201() As String
-        Return Class_47_Control.Function_String_14("U2VsZWN0IGxvZ3MgZmlsZQ==")
+        Return Function_String_82("U2VsZWN0IGxvZ3MgZmlsZQ==")
     End Function
 
 
@@ -913,49 +913,49 @@ Partial Public Class Class_8_Form
     ''' here.
     ''' </summary>
     Public Shared Function Function_String_202() As String
-        Return Class_47_Control.Function_String_14("Sm5hdGl2ZUhvb2st")
+        Return Function_String_82("Sm5hdGl2ZUhvb2st")
     End Function
 
     Public Shared Function Function_String_203() As String
-        Return Class_47_Control.Function_String_14("Sk5hdGl2ZUhvb2sgZm91bmQgIQ==")
+        Return Function_String_82("Sk5hdGl2ZUhvb2sgZm91bmQgIQ==")
     End Function
 
     Public Shared Function Function_String_204() As String
-        Return Class_47_Control.Function_String_14("TGVhbmVyMjYuZGxs")
+        Return Function_String_82("TGVhbmVyMjYuZGxs")
     End Function
 
     Public Shared Function Function_String_205() As String
-        Return Class_47_Control.Function_String_14("QnlwYXNzIGZvdW5kIDogQ2xlYW5lcg==")
+        Return Function_String_82("QnlwYXNzIGZvdW5kIDogQ2xlYW5lcg==")
     End Function
 
     Public Shared Function Function_String_206() As String
-        Return Class_47_Control.Function_String_14("TFNxdWFkLmRsbA==")
+        Return Function_String_82("TFNxdWFkLmRsbA==")
     End Function
 
     Public Shared Function Function_String_207() As String
-        Return Class_47_Control.Function_String_14("QnlwYXNzIGZvdW5kIDogTFNxdWFk")
+        Return Function_String_82("QnlwYXNzIGZvdW5kIDogTFNxdWFk")
     End Function
 
     Public Shared Function Function_String_208() As String
-        Return Class_47_Control.Function_String_14("TGVnaXQgIQ==")
+        Return Function_String_82("TGVnaXQgIQ==")
     End Function
 
 #End Region
 
     Public Shared Function Function_String_209() As String
-        Return Class_47_Control.Function_String_14("R2VvcGhhc3QgIzc5NTc=")
+        Return Function_String_82("R2VvcGhhc3QgIzc5NTc=")
     End Function
 
     Public Shared Function Function_String_210() As String
-        Return Class_47_Control.Function_String_14("U2F5bmVzcyAjMTIzNA==")
+        Return Function_String_82("U2F5bmVzcyAjMTIzNA==")
     End Function
 
     Public Shared Function Function_String_211() As String
-        Return Class_47_Control.Function_String_14("Q29udHJvdmVyc2VkICM4NzU0")
+        Return Function_String_82("Q29udHJvdmVyc2VkICM4NzU0")
     End Function
 
     Public Shared Function Function_String_212() As String
-        Return Class_47_Control.Function_String_14("UGlnbm91dWYgIzUxOTE=")
+        Return Function_String_82("UGlnbm91dWYgIzUxOTE=")
     End Function
 
 #End Region
