@@ -1,0 +1,38 @@
+Imports System.Diagnostics
+
+Public Class StartTests
+
+    <Fact>
+    Public Sub TheProgramOpensItsWindowOnTheMainPageWithItsLabelsDrawn()
+        Dim exe As String = GetType(Namespace_1.Class_8_Form).Assembly.Location
+        Using program As Process = Process.Start(New ProcessStartInfo("mono", """" & exe & """") With {.UseShellExecute = False})
+            Try
+                ' Mono makes an X window for each control, named after its text; a page gets one
+                ' when it is first shown.
+                Assert.NotEmpty(WaitForWindows("^Talsatia ScreenShare v1.2$"))
+                Assert.NotEmpty(WaitForWindows("^Main$"))
+                ' The label's text must be drawn, not only set: its inside holds dark pixels.
+                Pump(1500)
+                Dim label As String = WaitForWindows("^Powered by Talsatia$")(0)
+                Dim place As New Dictionary(Of String, String)
+                For Each line As String In Run("xwininfo", "-id " & label).Split({ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
+                    If line.Contains(":") Then place(line.Split(":"c)(0).Trim()) = line.Split(":"c)(1).Trim()
+                Next
+                Dim file As String = IO.Path.GetTempFileName() & ".png"
+                Run("import", String.Format("-window root -crop {0}x{1}+{2}+{3} {4}", place("Width"), place("Height"), place("Absolute upper-left X"), place("Absolute upper-left Y"), file))
+                Using picture As New Bitmap(file)
+                    Dim dark As Integer = 0
+                    For x As Integer = 3 To picture.Width - 4
+                        For y As Integer = 3 To picture.Height - 4
+                            If picture.GetPixel(x, y).GetBrightness() < 0.5 Then dark += 1
+                        Next
+                    Next
+                    Assert.True(dark > 20, "the label's text is not drawn")
+                End Using
+            Finally
+                program.Kill()
+            End Try
+        End Using
+    End Sub
+
+End Class
