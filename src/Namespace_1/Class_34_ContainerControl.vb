@@ -22,10 +22,20 @@ Namespace Namespace_1
         Private WithEvents minimBtn As Class_36_Control ' Button minimize
         Private WithEvents closeBtn As Class_36_Control ' Button close
 
+        Public Sub New()
+            ' The close button is always shown; the minimize button is added and removed while
+            ' painting, as Property_1 says.
+            minimBtn = New Class_36_Control With {.ButtonType = Class_36_Control.ControlBoxButton.Minimize}
+            closeBtn = New Class_36_Control With {.ButtonType = Class_36_Control.ControlBoxButton.Close}
+            Controls.Add(closeBtn)
+            ' The header band that OnPaint draws ends at y = 27; only a press above it drags.
+            xHeader = 27
+        End Sub
+
         '''''''''''''''''''''''''''''''''''''''''''''''''''''
         ''''''''' Overridable Sub Initialization '''''''''''
         '''''''''''''''''''''''''''''''''''''''''''''''''''''
-        Protected Overridable Sub Procedure_1(ByVal broaden As System.Windows.Forms.MouseEventArgs)
+        Protected Overrides Sub OnMouseDown(ByVal broaden As System.Windows.Forms.MouseEventArgs)
             MyBase.OnMouseDown(broaden)
             Dim Left = broaden.Button = Windows.Forms.MouseButtons.Left
             ' Dragging starts only for the left button inside the top xHeader pixels, and the
@@ -35,11 +45,11 @@ Namespace Namespace_1
                 xClickPoint = broaden.Location
             End If
         End Sub
-        Protected Overridable Sub Procedure_2(ByVal ferment As MouseEventArgs)
+        Protected Overrides Sub OnMouseUp(ByVal ferment As MouseEventArgs)
             MyBase.OnMouseUp(ferment)
             xCanDrag = False
         End Sub
-        Protected Overridable Sub Procedure_3(ByVal factualists As MouseEventArgs)
+        Protected Overrides Sub OnMouseMove(ByVal factualists As MouseEventArgs)
             MyBase.OnMouseMove(factualists)
             ' MousePosition is in screen coordinates, so subtracting the grab offset keeps the
             ' grabbed point under the cursor. A grab at (40,10) with the cursor at (500,300) puts
@@ -47,26 +57,26 @@ Namespace Namespace_1
             ' top-left corner.
             If xCanDrag Then Parent.Location = MousePosition - xClickPoint
         End Sub
-        Protected Overridable Sub Procedure_4(ByVal muddiness As InvalidateEventArgs)
+        Protected Overrides Sub OnInvalidated(ByVal muddiness As InvalidateEventArgs)
             MyBase.OnInvalidated(muddiness)
             ' Copies the caption to the form on every repaint request so the form title matches,
             ' which requires the control to sit on a form.
             Me.ParentForm.FindForm.Text = Me.Text
         End Sub
-        Protected Overridable Sub Procedure_5(ByVal ballooner As PaintEventArgs)
+        Protected Overrides Sub OnPaintBackground(ByVal ballooner As PaintEventArgs)
 
         End Sub
-        Protected Overridable Sub Procedure_6(ByVal whips As EventArgs)
+        Protected Overrides Sub OnTextChanged(ByVal whips As EventArgs)
             MyBase.OnTextChanged(whips)
             ' Repaints the drawn caption, and the repaint request also pushes Text to the form.
             Invalidate()
         End Sub
-        Protected Overridable Sub Procedure_7()
+        Protected Overrides Sub OnCreateControl()
             MyBase.OnCreateControl()
             ' The form's own border is removed because this control draws the frame.
             Me.ParentForm.FormBorderStyle = FormBorderStyle.None
         End Sub
-        Protected Overridable Sub Procedure_8()
+        Protected Overrides Sub CreateHandle()
             MyBase.CreateHandle()
         End Sub
         Public Property Property_0() As Boolean
@@ -97,7 +107,7 @@ Namespace Namespace_1
             ' parent form closes.
             If Property_0 Then Environment.Exit(0) Else Me.ParentForm.FindForm.Close()
         End Sub
-        Protected Overridable Sub Procedure_19(ByVal ricocheting As PaintEventArgs)
+        Protected Overrides Sub OnPaint(ByVal ricocheting As PaintEventArgs)
             ' Everything is drawn onto an off-screen bitmap first and copied to the screen in one
             ' step.
             Dim Bit As New Bitmap(Width, Height)

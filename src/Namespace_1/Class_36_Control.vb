@@ -10,7 +10,8 @@ Public Class Class_36_Control
 
     Sub New()
         MyBase.New()
-        Me.SetStyle(ControlStyles.UserPaint Or ControlStyles.SupportsTransparentBackColor, True)
+        ' ResizeRedraw repaints the whole face after OnPaint fixes the size for the ButtonType.
+        Me.SetStyle(ControlStyles.UserPaint Or ControlStyles.SupportsTransparentBackColor Or ControlStyles.ResizeRedraw, True)
 
         Me.BackColor = Color.Transparent
         Me.Font = New Font("Verdana", 8.25)
