@@ -1,6 +1,7 @@
 Imports System.Diagnostics
 Imports System.Threading
 Imports System.Threading.Tasks
+Imports System.Linq
 
 ''' <summary>
 ''' Drives the program's windows under Mono on the test display as a user would: the mouse and
@@ -77,3 +78,59 @@ Module Ui
     End Function
 
 End Module
+
+''' <summary>
+''' Answers the dialogs that an action opens, as a user would, and notes what they showed: a file
+''' dialog gets the given file typed into its file-name box (or its Cancel button when there is
+''' none), and each message box is read and closed with its OK button.
+''' </summary>
+Class User
+    Public ReadOnly Messages As New List(Of String)
+    Public ReadOnly Alerts As New List(Of String)
+    Public DialogTitle, DialogFilter As String
+    Private ReadOnly answered As New HashSet(Of Form)
+    Private ReadOnly file As String
+
+    Sub New(ByVal action As Action, Optional ByVal file As String = Nothing)
+        Me.file = file
+        Using watcher As New System.Windows.Forms.Timer With {.Interval = 400}
+            AddHandler watcher.Tick, AddressOf Answer
+            watcher.Start()
+            action()
+            Pump(800)
+        End Using
+    End Sub
+
+    Private Shared Function Field(ByVal owner As Object, ByVal name As String) As Object
+        Dim type As Type = owner.GetType()
+        Do While type.GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) Is Nothing
+            type = type.BaseType
+        Loop
+        Return type.GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(owner)
+    End Function
+
+    Private Sub Answer(ByVal sender As Object, ByVal e As EventArgs)
+        For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If answered.Contains(open) OrElse Not open.Visible Then Continue For
+            Select Case open.GetType().Name
+                Case "MessageBoxForm"
+                    answered.Add(open)
+                    Messages.Add(CStr(Field(open, "msgbox_text")))
+                    Alerts.Add(Field(open, "alert_type").ToString())
+                    ClickAt(DirectCast(Field(open, "buttons"), Button())(0), New Point(10, 10))
+                Case "DialogForm"
+                    answered.Add(open)
+                    Dim dialog As FileDialog = DirectCast(Field(open, "owner"), FileDialog)
+                    DialogTitle = dialog.Title
+                    DialogFilter = dialog.Filter
+                    If file Is Nothing Then
+                        ClickAt(DirectCast(Field(dialog, "cancelButton"), Button), New Point(10, 10))
+                    Else
+                        ClickAt(DirectCast(Field(dialog, "fileNameComboBox"), ComboBox), New Point(20, 10))
+                        Run("xdotool", "type --delay 5 """ & file & """")
+                        Run("xdotool", "key Return")
+                    End If
+            End Select
+        Next
+    End Sub
+End Class
