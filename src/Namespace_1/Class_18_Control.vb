@@ -9,7 +9,7 @@ Public Class Class_18_Control : Inherits Control
 
     Private G As Graphics
 
-    Protected Overridable Sub Procedure_1(ByVal jaded As PaintEventArgs)
+    Protected Overrides Sub OnPaint(ByVal jaded As PaintEventArgs)
         G = jaded.Graphics
         G.SmoothingMode = SmoothingMode.HighQuality
         G.TextRenderingHint = TextRenderingHint.ClearTypeGridFit
@@ -24,7 +24,7 @@ Public Class Class_18_Control : Inherits Control
         MyBase.OnPaint(jaded)
     End Sub
 
-    Protected Overridable Sub Procedure_2(ByVal fanaticised As EventArgs)
+    Protected Overrides Sub OnResize(ByVal fanaticised As EventArgs)
         MyBase.OnResize(fanaticised)
         ' Height is reset to 32 after every resize so the 15-point heading fits; only the width
         ' follows the layout.

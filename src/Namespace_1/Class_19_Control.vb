@@ -3,7 +3,7 @@ Public Class Class_19_Control : Inherits Control
 
     Private G As Graphics
 
-    Protected Overridable Sub Procedure_1(ByVal succession As PaintEventArgs)
+    Protected Overrides Sub OnPaint(ByVal succession As PaintEventArgs)
         G = succession.Graphics
         G.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
         G.TextRenderingHint = Drawing.Text.TextRenderingHint.ClearTypeGridFit
@@ -17,7 +17,7 @@ Public Class Class_19_Control : Inherits Control
         MyBase.OnPaint(succession)
     End Sub
 
-    Protected Overridable Sub Procedure_2(ByVal typewriters As EventArgs)
+    Protected Overrides Sub OnResize(ByVal typewriters As EventArgs)
         MyBase.OnResize(typewriters)
         ' Height is pinned at 6 pixels whatever the layout asks for, so the separator keeps its
         ' spacing.

@@ -76,7 +76,7 @@ Public Class Class_20_Control : Inherits Control
         End Set
     End Property
 
-    Protected Overridable Sub Procedure_9(ByVal eeriness As PaintEventArgs)
+    Protected Overrides Sub OnPaint(ByVal eeriness As PaintEventArgs)
         G = eeriness.Graphics
         G.SmoothingMode = SmoothingMode.HighQuality
         G.TextRenderingHint = TextRenderingHint.ClearTypeGridFit

@@ -50,7 +50,7 @@ Public Class Class_21_Control : Inherits Control
         End Set
     End Property
 
-    Protected Overridable Sub Procedure_7(caricature As PaintEventArgs)
+    Protected Overrides Sub OnPaint(caricature As PaintEventArgs)
         G = caricature.Graphics
         G.SmoothingMode = SmoothingMode.HighQuality
         G.TextRenderingHint = Drawing.Text.TextRenderingHint.ClearTypeGridFit
