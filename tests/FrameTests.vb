@@ -64,7 +64,7 @@ Public Class FrameTests
     Public Sub TheCloseButtonClosesTheWindowAndEndsTheProgram()
         Dim exe As String = GetType(Namespace_1.Class_8_Form).Assembly.Location
         Using program As Process = Process.Start(New ProcessStartInfo("mono", """" & exe & """") With {.UseShellExecute = False})
-            Run("xdotool", "mousemove " & CloseButtonOf("^Talsatia ScreenShare v1.2$") & " click 1")
+            Run("xdotool", "mousemove " & CloseButtonOf(MainText("")) & " click 1")
             Dim ended As Boolean = program.WaitForExit(15000)
             If Not ended Then program.Kill()
             Assert.True(ended, "the program still runs")

@@ -9,11 +9,11 @@ Public Class StartTests
             Try
                 ' Mono makes an X window for each control, named after its text; a page gets one
                 ' when it is first shown.
-                Assert.NotEmpty(WaitForWindows("^Talsatia ScreenShare v1.2$"))
+                Assert.NotEmpty(WaitForWindows(MainText("")))
                 Assert.NotEmpty(WaitForWindows("^Main$"))
                 ' The label's text must be drawn, not only set: its inside holds dark pixels.
                 Pump(1500)
-                Dim label As String = WaitForWindows("^Powered by Talsatia$")(0)
+                Dim label As String = WaitForWindows(MainText("Label1"))(0)
                 Dim place As New Dictionary(Of String, String)
                 For Each line As String In Run("xwininfo", "-id " & label).Split({ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
                     If line.Contains(":") Then place(line.Split(":"c)(0).Trim()) = line.Split(":"c)(1).Trim()

@@ -70,6 +70,17 @@ Module Ui
         Return DirectCast(owner.Controls.Find(name, True)(0), T)
     End Function
 
+    ''' <summary>
+    ''' The text of a control on the main form as the designer sets it, as a window name to
+    ''' search for.
+    ''' </summary>
+    Function MainText(ByVal name As String) As String
+        Using main As New Namespace_1.Class_8_Form()
+            Dim control As Control = If(name = "", main, main.Controls.Find(name, True)(0))
+            Return "^" & Text.RegularExpressions.Regex.Escape(control.Text) & "$"
+        End Using
+    End Function
+
     Function ShowMain() As Namespace_1.Class_8_Form
         Dim main As New Namespace_1.Class_8_Form()
         main.Show()
