@@ -21,14 +21,8 @@ Public Class FrameTests
         WaitForWindows(title)
         Pump(1500)
         For Each window As String In WaitForWindows(title)
-            Dim place As New Dictionary(Of String, String)
-            For Each line As String In Run("xwininfo", "-id " & window).Split({ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
-                Dim parts As String() = line.Split(":"c)
-                If parts.Length = 2 Then place(parts(0).Trim()) = parts(1).Trim()
-            Next
-            If place.ContainsKey("Map State") AndAlso place("Map State") = "IsViewable" Then
-                Return String.Format("{0} {1}", CInt(place("Absolute upper-left X")) + CInt(place("Width")) - 30, CInt(place("Absolute upper-left Y")) + 10)
-            End If
+            Dim area As Rectangle = WindowArea(window)
+            If Not area.IsEmpty Then Return String.Format("{0} {1}", area.Right - 30, area.Y + 10)
         Next
         Throw New Xunit.Sdk.XunitException("no window " & title)
     End Function

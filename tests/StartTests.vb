@@ -14,13 +14,7 @@ Public Class StartTests
                 ' The label's text must be drawn, not only set: its inside holds dark pixels.
                 Pump(1500)
                 Dim label As String = WaitForWindows(MainText("Label1"))(0)
-                Dim place As New Dictionary(Of String, String)
-                For Each line As String In Run("xwininfo", "-id " & label).Split({ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
-                    If line.Contains(":") Then place(line.Split(":"c)(0).Trim()) = line.Split(":"c)(1).Trim()
-                Next
-                Dim file As String = IO.Path.GetTempFileName() & ".png"
-                Run("import", String.Format("-window root -crop {0}x{1}+{2}+{3} {4}", place("Width"), place("Height"), place("Absolute upper-left X"), place("Absolute upper-left Y"), file))
-                Using picture As New Bitmap(file)
+                Using picture As Bitmap = ScreenShot(WindowArea(label))
                     Dim dark As Integer = 0
                     For x As Integer = 3 To picture.Width - 4
                         For y As Integer = 3 To picture.Height - 4

@@ -54,16 +54,35 @@ Module Ui
     End Function
 
     ''' <summary>
-    ''' A picture of the part of the screen that the control covers.
+    ''' Where a shown X window lies on the screen, as xwininfo tells; empty when it is not shown.
     ''' </summary>
-    Function Snapshot(ByVal target As Control) As Bitmap
-        Pump()
+    Function WindowArea(ByVal window As String) As Rectangle
+        Dim place As New Dictionary(Of String, String)
+        For Each line As String In Run("xwininfo", "-id " & window).Split({ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
+            Dim parts As String() = line.Split(":"c)
+            If parts.Length = 2 Then place(parts(0).Trim()) = parts(1).Trim()
+        Next
+        If Not place.ContainsKey("Map State") OrElse place("Map State") <> "IsViewable" Then Return Rectangle.Empty
+        Return New Rectangle(CInt(place("Absolute upper-left X")), CInt(place("Absolute upper-left Y")), CInt(place("Width")), CInt(place("Height")))
+    End Function
+
+    ''' <summary>
+    ''' A picture of a part of the screen.
+    ''' </summary>
+    Function ScreenShot(ByVal area As Rectangle) As Bitmap
         Dim file As String = IO.Path.GetTempFileName() & ".png"
-        Dim area As Rectangle = target.RectangleToScreen(target.ClientRectangle)
         Run("import", String.Format("-window root -crop {0}x{1}+{2}+{3} {4}", area.Width, area.Height, area.X, area.Y, file))
         Using loaded As New Bitmap(file)
             Return New Bitmap(loaded)
         End Using
+    End Function
+
+    ''' <summary>
+    ''' A picture of the part of the screen that the control covers.
+    ''' </summary>
+    Function Snapshot(ByVal target As Control) As Bitmap
+        Pump()
+        Return ScreenShot(target.RectangleToScreen(target.ClientRectangle))
     End Function
 
     Function Find(Of T As Control)(ByVal owner As Control, ByVal name As String) As T
