@@ -108,6 +108,10 @@ Public Class ControlsTests
                     Assert.True(If(alignment = StringAlignment.Near, left > right, right > left), "caption on the wrong side")
                 End Using
             Next
+
+            ' Each repaint releases what it draws with.
+            button.Size = New Size(400, 300)
+            Assert.True(GrowthOfRepaints(button, 200) < 40, "the repaints kept their memory")
         End Using
     End Sub
 

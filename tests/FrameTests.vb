@@ -47,6 +47,8 @@ Public Class FrameTests
                 Next
                 Assert.True(light > 20, "no caption in the header")
             End Using
+            ' Each repaint releases what it draws with: two hundred of them leave the memory as it was.
+            Assert.True(GrowthOfRepaints(theme, 200) < 40, "the repaints kept their memory")
 
             theme.Text = "Another caption"
             Pump()

@@ -85,6 +85,18 @@ Module Ui
         Return ScreenShot(target.RectangleToScreen(target.ClientRectangle))
     End Function
 
+    ''' <summary>
+    ''' How many megabytes the process grows by while the control repaints itself the given number
+    ''' of times.
+    ''' </summary>
+    Function GrowthOfRepaints(ByVal target As Control, ByVal times As Integer) As Long
+        Dim before As Long = Process.GetCurrentProcess().WorkingSet64
+        For i As Integer = 1 To times
+            target.Refresh()
+        Next
+        Return (Process.GetCurrentProcess().WorkingSet64 - before) \ (1024 * 1024)
+    End Function
+
     Function Find(Of T As Control)(ByVal owner As Control, ByVal name As String) As T
         Return DirectCast(owner.Controls.Find(name, True)(0), T)
     End Function

@@ -191,7 +191,9 @@ Namespace Namespace_1
                          .LineAlignment = StringAlignment.Center,
                          .Alignment = StringAlignment.Near})
 
-            ricocheting.Graphics.DrawImage(Bit.Clone(), 0, 0)
+            Using Copy As Image = Bit.Clone()
+                ricocheting.Graphics.DrawImage(Copy, 0, 0)
+            End Using
 
             '#########################################################
             '###################### Dispose #########################

@@ -143,7 +143,9 @@ Public Class Class_35_Control
         canvas.DrawString(Text, Font, Brushes.Black, New Rectangle(5, 0, (Width - 1), (Height - 1)), New StringFormat With {.LineAlignment = StringAlignment.Center, .Alignment = alignmentValue})
         canvas.DrawString(Text, Font, Brushes.White, New Rectangle(5, 1, (Width - 1), (Height - 1)), New StringFormat With {.LineAlignment = StringAlignment.Center, .Alignment = alignmentValue})
 
-        e.Graphics.DrawImage(background.Clone, 0, 0)
+        Using copy As Image = background.Clone
+            e.Graphics.DrawImage(copy, 0, 0)
+        End Using
         canvas.Dispose() : background.Dispose()
     End Sub
 

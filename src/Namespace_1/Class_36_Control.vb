@@ -149,7 +149,9 @@ Public Class Class_36_Control
         End Select
 
         ' The finished bitmap is copied in one call, so the screen never shows a half-drawn face.
-        e.Graphics.DrawImage(closed.Clone, 0, 0)
+        Using copy As Image = closed.Clone
+            e.Graphics.DrawImage(copy, 0, 0)
+        End Using
         canvas.Dispose() : closed.Dispose()
     End Sub
 

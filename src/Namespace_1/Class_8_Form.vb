@@ -39,6 +39,7 @@ Partial Public Class Class_8_Form
             ' The whole file goes into one string. A signature can therefore match across line
             ' breaks, and a very large dump needs that much memory at once.
             Kililicious = Mililicious.ReadToEnd
+            Mililicious.Close()
 
             ' String.Contains compares ordinally and is case-sensitive, so a signature must match
             ' the file byte for byte in case and punctuation. The chain stops at the first hit. If
@@ -316,6 +317,7 @@ Partial Public Class Class_8_Form
             Dim Kravoss As New StreamReader(Orwelliusss.FileName)
             Dim Randotroxz As String
             Randotroxz = Kravoss.ReadToEnd
+            Kravoss.Close()
 
             ' Checked in this order, and the first match wins. A file holding two of these
             ' signatures reports only the earlier one.
