@@ -6,10 +6,10 @@ Module Example
 
     Sub Main()
         Dim window As New Form With {.Text = "Controls", .BackColor = Color.White, .ClientSize = New Size(320, 170)}
-        window.Controls.Add(New Namespace_1.Class_18_Control With {.Text = "Heading", .Location = New Point(12, 12), .Width = 296})
-        window.Controls.Add(New Namespace_1.Class_19_Control With {.Location = New Point(12, 50), .Width = 296})
-        window.Controls.Add(New Namespace_1.Class_20_Control With {.Location = New Point(12, 66), .Size = New Size(90, 90), .Property_0 = True, .Property_1 = 65})
-        window.Controls.Add(New Namespace_1.Class_21_Control With {.Location = New Point(120, 104), .Size = New Size(188, 14), .Property_0 = 40})
+        window.Controls.Add(New Namespace_1.HeadingLabel With {.Text = "Heading", .Location = New Point(12, 12), .Width = 296})
+        window.Controls.Add(New Namespace_1.Separator With {.Location = New Point(12, 50), .Width = 296})
+        window.Controls.Add(New Namespace_1.CircularIndicator With {.Location = New Point(12, 66), .Size = New Size(90, 90), .DisplayMaximum = True, .Value = 65})
+        window.Controls.Add(New Namespace_1.FlatBar With {.Location = New Point(120, 104), .Size = New Size(188, 14), .Value = 40})
         Application.Run(window)
     End Sub
 

@@ -3,11 +3,11 @@ Imports Namespace_8
 
 Public Class ControlsTests
 
-    Private Class Strip25 : Inherits Class_25_TabControl : End Class
-    Private Class Strip26 : Inherits Class_26_TabControl : End Class
-    Private Class Toggle : Inherits Class_27_Control : End Class
-    Private Class Radio : Inherits Class_29_Control : End Class
-    Private Class Push : Inherits Class_31_Control : End Class
+    Private Class SideStrip : Inherits SideTabControlBase : End Class
+    Private Class TopStrip : Inherits TopTabControlBase : End Class
+    Private Class Toggle : Inherits ToggleControlBase : End Class
+    Private Class Radio : Inherits RadioControlBase : End Class
+    Private Class Push : Inherits PushControlBase : End Class
 
     ''' <summary>
     ''' A white window holding the controls, shown on the test display.
@@ -30,8 +30,8 @@ Public Class ControlsTests
 
     <Fact>
     Public Sub TheHeadingAndTheSeparatorKeepTheirHeightsAfterAResize()
-        Dim heading As New Class_18_Control With {.Text = "Heading", .Location = New Point(0, 0)}
-        Dim separator As New Class_19_Control With {.Location = New Point(0, 100)}
+        Dim heading As New HeadingLabel With {.Text = "Heading", .Location = New Point(0, 0)}
+        Dim separator As New Separator With {.Location = New Point(0, 100)}
         Using window As Form = Host(heading, separator)
             heading.Size = New Size(200, 80)
             separator.Size = New Size(200, 80)
@@ -45,21 +45,21 @@ Public Class ControlsTests
 
     <Fact>
     Public Sub TheIndicatorClampsItsValueToItsRange()
-        Dim indicator As New Class_20_Control
-        indicator.Property_1 = 150
-        Assert.Equal(100.0F, indicator.Property_1)
-        indicator.Property_1 = -5
-        Assert.Equal(0.0F, indicator.Property_1)
-        indicator.Property_1 = 80
-        indicator.Property_2 = 60
-        Assert.Equal(60.0F, indicator.Property_1)
-        indicator.Property_3 = 70
-        Assert.Equal(70.0F, indicator.Property_1)
+        Dim indicator As New CircularIndicator
+        indicator.Value = 150
+        Assert.Equal(100.0F, indicator.Value)
+        indicator.Value = -5
+        Assert.Equal(0.0F, indicator.Value)
+        indicator.Value = 80
+        indicator.Maximum = 60
+        Assert.Equal(60.0F, indicator.Value)
+        indicator.Minimum = 70
+        Assert.Equal(70.0F, indicator.Value)
     End Sub
 
     <Fact>
     Public Sub TheIndicatorPaintsItsValuesShareOfTheCircle()
-        Dim indicator As New Class_20_Control With {.Size = New Size(100, 100), .Property_1 = 25}
+        Dim indicator As New CircularIndicator With {.Size = New Size(100, 100), .Value = 25}
         Using window As Form = Host(indicator), picture As Bitmap = Snapshot(indicator)
             ' A quarter turn from the top: the upper right is blue, the lower right grey.
             Assert.True(IsBlue(picture.GetPixel(83, 16)), "no value arc")
@@ -69,7 +69,7 @@ Public Class ControlsTests
 
     <Fact>
     Public Sub TheBarFillsItsValuesShareOfItsWidth()
-        Dim bar As New Class_21_Control With {.Size = New Size(200, 10), .Property_0 = 30}
+        Dim bar As New FlatBar With {.Size = New Size(200, 10), .Value = 30}
         Using window As Form = Host(bar), picture As Bitmap = Snapshot(bar)
             Assert.True(IsBlue(picture.GetPixel(50, 5)))
             Assert.True(IsGrey(picture.GetPixel(70, 5)))
@@ -78,7 +78,7 @@ Public Class ControlsTests
 
     <Fact>
     Public Sub TheButtonHasIdleHoverAndPressedFacesAndPlacesItsCaption()
-        Dim button As New Class_35_Control With {.Text = "OK", .Location = New Point(20, 20)}
+        Dim button As New InfluenceButton With {.Text = "OK", .Location = New Point(20, 20)}
         Using window As Form = Host(button)
             MoveTo(window, New Point(300, 200))
             Dim idle As Bitmap = Snapshot(button)
@@ -95,7 +95,7 @@ Public Class ControlsTests
             ' The caption's white text lies on the side its alignment names.
             MoveTo(window, New Point(300, 200))
             For Each alignment As StringAlignment In {StringAlignment.Near, StringAlignment.Far}
-                button.Property_0 = alignment
+                button.TextAlignment = alignment
                 Using picture As Bitmap = Snapshot(button)
                     Dim left As Integer = 0, right As Integer = 0
                     For x As Integer = 0 To picture.Width - 1
@@ -117,8 +117,8 @@ Public Class ControlsTests
 
     <Fact>
     Public Sub TheTitleButtonTakesTheSizeOfItsType()
-        Dim close As New Class_36_Control With {.ButtonType = Class_36_Control.ControlBoxButton.Close, .Size = New Size(60, 40)}
-        Dim minimize As New Class_36_Control With {.ButtonType = Class_36_Control.ControlBoxButton.Minimize, .Size = New Size(60, 40), .Location = New Point(100, 0)}
+        Dim close As New InfluenceControlBox With {.ButtonType = InfluenceControlBox.ControlBoxButton.Close, .Size = New Size(60, 40)}
+        Dim minimize As New InfluenceControlBox With {.ButtonType = InfluenceControlBox.ControlBoxButton.Minimize, .Size = New Size(60, 40), .Location = New Point(100, 0)}
         Using window As Form = Host(close, minimize)
             Assert.Equal(New Size(43, 21), close.Size)
             Assert.Equal(New Size(30, 21), minimize.Size)
@@ -127,11 +127,11 @@ Public Class ControlsTests
 
     <Fact>
     Public Sub TheTabBasesTrackTheHoveredUnselectedTabAndStyleTheirPages()
-        For Each strip As TabControl In {DirectCast(New Strip25(), TabControl), New Strip26()}
+        For Each strip As TabControl In {DirectCast(New SideStrip(), TabControl), New TopStrip()}
             strip.Size = New Size(300, 200)
             strip.TabPages.AddRange({New TabPage("a"), New TabPage("b"), New TabPage("c")})
             Using window As Form = Host(strip)
-                Dim hover As Func(Of Integer) = Function() CInt(CallByName(strip, "Property_1", CallType.Get))
+                Dim hover As Func(Of Integer) = Function() CInt(CallByName(strip, "HoverIndex", CallType.Get))
                 Dim middle As Func(Of Integer, Point) = Function(index) New Point(strip.GetTabRect(index).X + strip.GetTabRect(index).Width \ 2, strip.GetTabRect(index).Y + strip.GetTabRect(index).Height \ 2)
                 MoveTo(strip, middle(1))
                 Assert.Equal(1, hover())
@@ -153,19 +153,19 @@ Public Class ControlsTests
     Public Sub TheToggleFlipsAndRaisesItsEventOnlyWhileEnabled()
         Dim toggle As New Toggle With {.Size = New Size(40, 20)}
         Dim raised As Integer = 0
-        AddHandler toggle.Event_0, Sub() raised += 1
+        AddHandler toggle.CheckedChanged, Sub() raised += 1
         Using window As Form = Host(toggle)
             Assert.Equal(Cursors.Hand, toggle.Cursor)
             ClickAt(toggle, New Point(10, 10))
-            Assert.True(toggle.Property_2)
+            Assert.True(toggle.Checked)
             ClickAt(toggle, New Point(10, 10))
-            Assert.False(toggle.Property_2)
+            Assert.False(toggle.Checked)
             Assert.Equal(2, raised)
 
-            toggle.Property_1 = False
+            toggle.IsEnabled = False
             Assert.Equal(Cursors.Default, toggle.Cursor)
             ClickAt(toggle, New Point(10, 10))
-            Assert.False(toggle.Property_2)
+            Assert.False(toggle.Checked)
             Assert.Equal(2, raised)
         End Using
     End Sub
@@ -174,25 +174,25 @@ Public Class ControlsTests
     Public Sub TheRadioLeavesOneCheckedAmongItsSiblings()
         Dim first As New Radio With {.Size = New Size(40, 20)}
         Dim second As New Radio With {.Size = New Size(40, 20), .Location = New Point(50, 0)}
-        Dim elsewhere As New Radio With {.Size = New Size(40, 20), .Property_2 = True}
+        Dim elsewhere As New Radio With {.Size = New Size(40, 20), .Checked = True}
         Dim group As New Panel With {.Size = New Size(100, 30)}
         Dim other As New Panel With {.Size = New Size(100, 30), .Location = New Point(0, 100)}
         group.Controls.AddRange({first, second})
         other.Controls.Add(elsewhere)
         Dim raised As Integer = 0
-        AddHandler second.Event_0, Sub() raised += 1
+        AddHandler second.CheckedChanged, Sub() raised += 1
         Using window As Form = Host(group, other)
             ClickAt(first, New Point(10, 10))
             ClickAt(second, New Point(10, 10))
-            Assert.False(first.Property_2)
-            Assert.True(second.Property_2)
-            Assert.True(elsewhere.Property_2)
+            Assert.False(first.Checked)
+            Assert.True(second.Checked)
+            Assert.True(elsewhere.Checked)
             Assert.Equal(1, raised)
 
-            first.Property_0 = False
+            first.Active = False
             ClickAt(first, New Point(10, 10))
-            Assert.False(first.Property_2)
-            Assert.True(second.Property_2)
+            Assert.False(first.Checked)
+            Assert.True(second.Checked)
         End Using
     End Sub
 
@@ -200,11 +200,11 @@ Public Class ControlsTests
     Public Sub ThePushRaisesItsEventOnlyWhileEnabled()
         Dim push As New Push With {.Size = New Size(40, 20)}
         Dim raised As Integer = 0
-        AddHandler push.Event_0, Sub() raised += 1
+        AddHandler push.Clicked, Sub() raised += 1
         Using window As Form = Host(push)
             ClickAt(push, New Point(10, 10))
             Assert.Equal(1, raised)
-            push.Property_0 = False
+            push.Active = False
             ClickAt(push, New Point(10, 10))
             Assert.Equal(1, raised)
         End Using
@@ -213,10 +213,10 @@ Public Class ControlsTests
     <Fact>
     Public Sub TheBase64HelpersDecodeAsciiAlikeAndRefuseMalformedText()
         Dim helpers As Func(Of String, String)() = {
-            AddressOf Class_8_Form.Function_String_82, AddressOf Class_18_Control.Function_String_3,
-            AddressOf Class_19_Control.Function_String_3, AddressOf Class_20_Control.Function_String_10,
-            AddressOf Class_21_Control.Function_String_8, AddressOf Class_34_ContainerControl.Function_String_22,
-            AddressOf Class_35_Control.DecodeBase64, AddressOf Class_36_Control.DecodeBase64}
+            AddressOf MainForm.DecodeBase64Ascii, AddressOf HeadingLabel.DecodeBase64Ascii,
+            AddressOf Separator.DecodeBase64Ascii, AddressOf CircularIndicator.DecodeBase64Ascii,
+            AddressOf FlatBar.DecodeBase64Ascii, AddressOf InfluenceTheme.DecodeBase64Ascii,
+            AddressOf InfluenceButton.DecodeBase64Ascii, AddressOf InfluenceControlBox.DecodeBase64Ascii}
         Dim encoded As String = Convert.ToBase64String({CByte(65), CByte(98), CByte(200)})
         For Each helper As Func(Of String, String) In helpers
             Assert.Equal("Ab?", helper(encoded))

@@ -2,13 +2,13 @@ Imports System.Diagnostics
 
 Public Class FrameTests
 
-    Private Shared Function Frame(ByVal owner As Form) As Namespace_1.Class_34_ContainerControl
-        Return Find(Of Namespace_1.Class_34_ContainerControl)(owner, "InfluenceTheme1")
+    Private Shared Function Frame(ByVal owner As Form) As Namespace_1.InfluenceTheme
+        Return Find(Of Namespace_1.InfluenceTheme)(owner, "InfluenceTheme1")
     End Function
 
-    Private Shared Function TitleButton(ByVal owner As Control, ByVal kind As Namespace_1.Class_36_Control.ControlBoxButton) As Namespace_1.Class_36_Control
+    Private Shared Function TitleButton(ByVal owner As Control, ByVal kind As Namespace_1.InfluenceControlBox.ControlBoxButton) As Namespace_1.InfluenceControlBox
         For Each child As Control In owner.Controls
-            If TypeOf child Is Namespace_1.Class_36_Control AndAlso DirectCast(child, Namespace_1.Class_36_Control).ButtonType = kind Then Return DirectCast(child, Namespace_1.Class_36_Control)
+            If TypeOf child Is Namespace_1.InfluenceControlBox AndAlso DirectCast(child, Namespace_1.InfluenceControlBox).ButtonType = kind Then Return DirectCast(child, Namespace_1.InfluenceControlBox)
         Next
         Return Nothing
     End Function
@@ -29,11 +29,11 @@ Public Class FrameTests
 
     <Fact>
     Public Sub TheFramePaintsItsHeaderAndCaptionAndGivesTheFormItsTitle()
-        Using main As Namespace_1.Class_8_Form = ShowMain()
-            Dim theme As Namespace_1.Class_34_ContainerControl = Frame(main)
+        Using main As Namespace_1.MainForm = ShowMain()
+            Dim theme As Namespace_1.InfluenceTheme = Frame(main)
             Assert.Equal(FormBorderStyle.None, main.FormBorderStyle)
             Assert.Equal(theme.Text, main.Text)
-            Dim close As Namespace_1.Class_36_Control = TitleButton(theme, Namespace_1.Class_36_Control.ControlBoxButton.Close)
+            Dim close As Namespace_1.InfluenceControlBox = TitleButton(theme, Namespace_1.InfluenceControlBox.ControlBoxButton.Close)
             Assert.Equal(New Point(theme.Width - 52, 0), close.Location)
 
             Using picture As Bitmap = Snapshot(theme)
@@ -58,7 +58,7 @@ Public Class FrameTests
 
     <Fact>
     Public Sub TheCloseButtonClosesTheWindowAndEndsTheProgram()
-        Dim exe As String = GetType(Namespace_1.Class_8_Form).Assembly.Location
+        Dim exe As String = GetType(Namespace_1.MainForm).Assembly.Location
         Using program As Process = Process.Start(New ProcessStartInfo("mono", """" & exe & """") With {.UseShellExecute = False})
             Run("xdotool", "mousemove " & CloseButtonOf(MainText("")) & " click 1")
             Dim ended As Boolean = program.WaitForExit(15000)
@@ -85,22 +85,22 @@ Public Class FrameTests
 
     <Fact>
     Public Sub TheMinimizeButtonFollowsProperty1AndMinimizesTheWindow()
-        Using main As Namespace_1.Class_8_Form = ShowMain()
-            Dim theme As Namespace_1.Class_34_ContainerControl = Frame(main)
-            Assert.Null(TitleButton(theme, Namespace_1.Class_36_Control.ControlBoxButton.Minimize))
+        Using main As Namespace_1.MainForm = ShowMain()
+            Dim theme As Namespace_1.InfluenceTheme = Frame(main)
+            Assert.Null(TitleButton(theme, Namespace_1.InfluenceControlBox.ControlBoxButton.Minimize))
 
-            theme.Property_1 = True
+            theme.ShowMinimize = True
             Pump()
-            Dim minimize As Namespace_1.Class_36_Control = TitleButton(theme, Namespace_1.Class_36_Control.ControlBoxButton.Minimize)
+            Dim minimize As Namespace_1.InfluenceControlBox = TitleButton(theme, Namespace_1.InfluenceControlBox.ControlBoxButton.Minimize)
             Assert.NotNull(minimize)
-            Assert.True(minimize.Left < TitleButton(theme, Namespace_1.Class_36_Control.ControlBoxButton.Close).Left)
+            Assert.True(minimize.Left < TitleButton(theme, Namespace_1.InfluenceControlBox.ControlBoxButton.Close).Left)
             ClickAt(minimize, New Point(10, 10))
             Assert.Equal(FormWindowState.Minimized, main.WindowState)
 
             main.WindowState = FormWindowState.Normal
-            theme.Property_1 = False
+            theme.ShowMinimize = False
             Pump()
-            Assert.Null(TitleButton(theme, Namespace_1.Class_36_Control.ControlBoxButton.Minimize))
+            Assert.Null(TitleButton(theme, Namespace_1.InfluenceControlBox.ControlBoxButton.Minimize))
         End Using
     End Sub
 
@@ -119,14 +119,14 @@ Public Class FrameTests
 
     <Fact>
     Public Sub DraggingTheHeaderWithTheLeftButtonMovesTheWindow()
-        Using main As Namespace_1.Class_8_Form = ShowMain()
+        Using main As Namespace_1.MainForm = ShowMain()
             Assert.Equal(New Point(60, 40), Drag(Frame(main), New Point(200, 12), 1))
             ' The right button does not drag.
             Assert.Equal(Point.Empty, Drag(Frame(main), New Point(200, 12), 3))
         End Using
         ' Below the header band the left button does not drag either.
         Using plain As New Form With {.Size = New Size(300, 200)}
-            Dim theme As New Namespace_1.Class_34_ContainerControl With {.Dock = DockStyle.Fill, .Text = "plain"}
+            Dim theme As New Namespace_1.InfluenceTheme With {.Dock = DockStyle.Fill, .Text = "plain"}
             plain.Controls.Add(theme)
             plain.Show()
             Pump(600)

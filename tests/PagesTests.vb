@@ -3,11 +3,11 @@ Imports Namespace_1
 Public Class PagesTests
 
     Private Shared Function Resource(ByVal name As String) As Bitmap
-        Return DirectCast(New Resources.ResourceManager("Resources", GetType(Class_8_Form).Assembly).GetObject(name), Bitmap)
+        Return DirectCast(New Resources.ResourceManager("Resources", GetType(MainForm).Assembly).GetObject(name), Bitmap)
     End Function
 
-    Private Shared Function ShowPage(ByVal index As Integer) As Class_8_Form
-        Dim main As Class_8_Form = ShowMain()
+    Private Shared Function ShowPage(ByVal index As Integer) As MainForm
+        Dim main As MainForm = ShowMain()
         Find(Of TabControl)(main, "StrafeTabControl1").SelectedIndex = index
         Pump()
         Return main
@@ -33,48 +33,48 @@ Public Class PagesTests
 
     <Fact>
     Public Sub DiscordAndTeamspeakShowTheirMessages()
-        Using main As Class_8_Form = ShowPage(0)
-            Shows(Press(main, "InfluenceButton1"), Class_8_Form.Function_String_83())
-            Shows(Press(main, "InfluenceButton3"), Class_8_Form.Function_String_85())
+        Using main As MainForm = ShowPage(0)
+            Shows(Press(main, "InfluenceButton1"), MainForm.DiscordInvite())
+            Shows(Press(main, "InfluenceButton3"), MainForm.TeamspeakAddress())
         End Using
     End Sub
 
     <Fact>
     Public Sub EachCreditButtonShowsItsMessage()
-        Using main As Class_8_Form = ShowPage(3)
-            Shows(Press(main, "InfluenceButton6"), Class_8_Form.Function_String_210())
-            Shows(Press(main, "InfluenceButton7"), Class_8_Form.Function_String_209())
-            Shows(Press(main, "InfluenceButton8"), Class_8_Form.Function_String_211())
-            Shows(Press(main, "InfluenceButton9"), Class_8_Form.Function_String_212())
+        Using main As MainForm = ShowPage(3)
+            Shows(Press(main, "InfluenceButton6"), MainForm.GarritroDiscord())
+            Shows(Press(main, "InfluenceButton7"), MainForm.SeltetraDiscord())
+            Shows(Press(main, "InfluenceButton8"), MainForm.PritavikDiscord())
+            Shows(Press(main, "InfluenceButton9"), MainForm.TalsatiaDiscord())
         End Using
     End Sub
 
     <Fact>
     Public Sub TheJavawScanNamesTheFirstSignatureInTheCodesOrder()
-        Using main As Class_8_Form = ShowPage(1)
+        Using main As MainForm = ShowPage(1)
             Dim picture As PictureBox = Find(Of PictureBox)(main, "PictureBox5")
             ' The file holds a late signature before an earlier one; the code's order decides.
-            Dim seen As User = Press(main, "InfluenceButton4", LogFile(Class_8_Form.Function_String_197(), "JNativesHook"))
-            Assert.True(seen.DialogTitle = Class_8_Form.Function_String_87() AndAlso seen.DialogFilter = Class_8_Form.Function_String_86(), "another dialog")
-            Shows(seen, Class_8_Form.Function_String_123())
+            Dim seen As User = Press(main, "InfluenceButton4", LogFile(MainForm.Function_String_197(), "JNativesHook"))
+            Assert.True(seen.DialogTitle = MainForm.JavawDialogTitle() AndAlso seen.DialogFilter = MainForm.JavawDialogFilter(), "another dialog")
+            Shows(seen, MainForm.Function_String_123())
             Assert.Equal({"Error"}, seen.Alerts)
             Assert.Equal(Resource("okay2").Size, picture.Image.Size)
 
-            seen = Press(main, "InfluenceButton4", LogFile("x " & Class_8_Form.Function_String_88() & " y"))
-            Shows(seen, Class_8_Form.Function_String_89())
+            seen = Press(main, "InfluenceButton4", LogFile("x " & MainForm.Function_String_88() & " y"))
+            Shows(seen, MainForm.Function_String_89())
         End Using
     End Sub
 
     <Fact>
     Public Sub TheJavawScanWithoutASignatureGivesTheAllClearAndCancellingChangesNothing()
-        Using main As Class_8_Form = ShowPage(1)
+        Using main As MainForm = ShowPage(1)
             Dim picture As PictureBox = Find(Of PictureBox)(main, "PictureBox5")
             Dim before As Image = picture.Image
             Assert.Empty(Press(main, "InfluenceButton4").Messages)
             Assert.Same(before, picture.Image)
 
             Dim seen As User = Press(main, "InfluenceButton4", LogFile("a clean log", "nothing to see"))
-            Shows(seen, Class_8_Form.Function_String_199())
+            Shows(seen, MainForm.JavawCleanMessage())
             Assert.Equal({"Default"}, seen.Alerts)
             Assert.Equal(Resource("okay3").Size, picture.Image.Size)
         End Using
@@ -82,16 +82,16 @@ Public Class PagesTests
 
     <Fact>
     Public Sub TheExplorerScanFindsItsBypassSignaturesInOrderOrGivesTheAllClear()
-        Using main As Class_8_Form = ShowPage(2)
+        Using main As MainForm = ShowPage(2)
             Dim picture As PictureBox = Find(Of PictureBox)(main, "PictureBox8")
-            Dim seen As User = Press(main, "InfluenceButton5", LogFile(Class_8_Form.Function_String_206(), Class_8_Form.Function_String_202()))
-            Assert.True(seen.DialogTitle = Class_8_Form.Function_String_201() AndAlso seen.DialogFilter = Class_8_Form.Function_String_200(), "another dialog")
-            Shows(seen, Class_8_Form.Function_String_203())
+            Dim seen As User = Press(main, "InfluenceButton5", LogFile(MainForm.Function_String_206(), MainForm.Function_String_202()))
+            Assert.True(seen.DialogTitle = MainForm.ExplorerDialogTitle() AndAlso seen.DialogFilter = MainForm.ExplorerDialogFilter(), "another dialog")
+            Shows(seen, MainForm.Function_String_203())
             Assert.Equal({"Error"}, seen.Alerts)
             Assert.Equal(Resource("okay2").Size, picture.Image.Size)
 
             seen = Press(main, "InfluenceButton5", LogFile("a clean log"))
-            Shows(seen, Class_8_Form.Function_String_208())
+            Shows(seen, MainForm.ExplorerCleanMessage())
             Assert.Equal(Resource("okay3").Size, picture.Image.Size)
         End Using
     End Sub

@@ -4,7 +4,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub TheProgramOpensItsWindowOnTheMainPageWithItsLabelsDrawn()
-        Dim exe As String = GetType(Namespace_1.Class_8_Form).Assembly.Location
+        Dim exe As String = GetType(Namespace_1.MainForm).Assembly.Location
         Using program As Process = Process.Start(New ProcessStartInfo("mono", """" & exe & """") With {.UseShellExecute = False})
             Try
                 ' Mono makes an X window for each control, named after its text; a page gets one

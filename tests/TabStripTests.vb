@@ -2,8 +2,8 @@ Public Class TabStripTests
 
     <Fact>
     Public Sub AClickOnAHeaderShowsItsPage()
-        Using main As Namespace_1.Class_8_Form = ShowMain()
-            Dim strip As Namespace_1.Class_13_Class_25 = Find(Of Namespace_1.Class_13_Class_25)(main, "StrafeTabControl1")
+        Using main As Namespace_1.MainForm = ShowMain()
+            Dim strip As Namespace_1.StrafeTabControl = Find(Of Namespace_1.StrafeTabControl)(main, "StrafeTabControl1")
             For Each index As Integer In {3, 1}
                 Dim header As Rectangle = strip.GetTabRect(index)
                 ClickAt(strip, New Point(header.X + header.Width \ 2, header.Y + header.Height \ 2))
@@ -15,11 +15,11 @@ Public Class TabStripTests
 
     <Fact>
     Public Sub TheHeadersShowTheirTextWithTheSelectedAndTheHoveredOneToldApart()
-        Using main As Namespace_1.Class_8_Form = ShowMain()
-            Dim strip As Namespace_1.Class_13_Class_25 = Find(Of Namespace_1.Class_13_Class_25)(main, "StrafeTabControl1")
+        Using main As Namespace_1.MainForm = ShowMain()
+            Dim strip As Namespace_1.StrafeTabControl = Find(Of Namespace_1.StrafeTabControl)(main, "StrafeTabControl1")
             Dim hovered As Rectangle = strip.GetTabRect(2)
             MoveTo(strip, New Point(hovered.X + 10, hovered.Y + 5))
-            Assert.Equal(2, strip.Property_1)
+            Assert.Equal(2, strip.HoverIndex)
 
             Using picture As Bitmap = Snapshot(strip)
                 Dim selected As Rectangle = strip.GetTabRect(0)

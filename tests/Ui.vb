@@ -106,14 +106,14 @@ Module Ui
     ''' search for.
     ''' </summary>
     Function MainText(ByVal name As String) As String
-        Using main As New Namespace_1.Class_8_Form()
+        Using main As New Namespace_1.MainForm()
             Dim control As Control = If(name = "", main, main.Controls.Find(name, True)(0))
             Return "^" & Text.RegularExpressions.Regex.Escape(control.Text) & "$"
         End Using
     End Function
 
-    Function ShowMain() As Namespace_1.Class_8_Form
-        Dim main As New Namespace_1.Class_8_Form()
+    Function ShowMain() As Namespace_1.MainForm
+        Dim main As New Namespace_1.MainForm()
         main.Show()
         Pump(600)
         Return main

@@ -19,7 +19,7 @@ Namespace My
         Protected Overrides Sub OnCreateMainForm()
             ' Mono draws a Label's text empty unless compatible text rendering is on.
             Global.System.Windows.Forms.Application.SetCompatibleTextRenderingDefault(True)
-            Me.MainForm = Global.Namespace_1.Class_8_Form
+            Me.MainForm = Global.Namespace_1.MainForm
         End Sub
     End Class
 End Namespace

@@ -1,15 +1,24 @@
+Imports System.Windows.Forms
+
 Namespace Namespace_8
 ''' <summary>
-''' Base for a left-aligned tab strip that tracks which unselected tab the pointer is over.
+''' Same hover tracking as SideTabControlBase, for small fixed tabs along the top.
 ''' </summary>
-Public MustInherit Class Class_25_TabControl : Inherits System.Windows.Forms.TabControl
+Public MustInherit Class TopTabControlBase : Inherits TabControl
+
+
+    'Pour ne pas avoir à contrôler le style utiliser et la localisation.
+    ReadOnly Property IsHovering() As Boolean
+        Get
+            Return HoverIndex <> -1
+        End Get
+    End Property
 
     Sub New()
         Me.DoubleBuffered = True
-        Me.Alignment = Windows.Forms.TabAlignment.Left
-        ' Field_2 already holds 180 here, because field initializers run before the constructor
-        ' body; changing it later does not resize the tabs.
-        Me.ItemSize = New Size(40, Field_2)
+        Me.Alignment = Windows.Forms.TabAlignment.Top
+        ' Fixed 15 by 15 tabs; HeaderWidth plays no part in this size.
+        Me.ItemSize = New Size(15, 15)
         Me.SizeMode = Windows.Forms.TabSizeMode.Fixed
         Me.Font = New Font("Segoe UI", 9.0!)
     End Sub
@@ -18,17 +27,10 @@ Public MustInherit Class Class_25_TabControl : Inherits System.Windows.Forms.Tab
     ''' -1 means no tab is hovered.
     ''' </summary>
     Dim indexSurvol As Integer = -1
-    Public Field_0 As Rectangle, Field_1 As Rectangle, Field_2 As Integer = 180
-
-    'Pour ne pas avoir à contrôler le style utiliser et la localisation.
-    ReadOnly Property Property_0() As Boolean
-        Get
-            Return Property_1 <> -1
-        End Get
-    End Property
+    Public Field_0 As Rectangle, Field_1 As Rectangle, HeaderWidth As Integer = 20
 
     'Pour contrôler la position de la souris
-    Property Property_1() As Integer
+    Property HoverIndex() As Integer
         Get
             Return indexSurvol
         End Get
@@ -36,6 +38,7 @@ Public MustInherit Class Class_25_TabControl : Inherits System.Windows.Forms.Tab
             indexSurvol = value
         End Set
     End Property
+
 
     'Mise à jour de l'affichage
     Protected Overrides Sub OnCreateControl()
@@ -47,31 +50,30 @@ Public MustInherit Class Class_25_TabControl : Inherits System.Windows.Forms.Tab
     'Contrôle des nouveaux controles.
     Protected Overrides Sub OnControlAdded(ByVal e As System.Windows.Forms.ControlEventArgs)
         MyBase.OnControlAdded(e)
-        ' Every added page gets these colours and font, replacing any set before it was added.
+        ' Every added page gets these colours and font, replacing any set beforehand.
         e.Control.BackColor = Color.White
-        e.Control.ForeColor = Namespace_1.Class_12_Object.Function_Color_2("#72778D")
+        e.Control.ForeColor = Namespace_1.DrawingHelpers.ColorFromHex("#72778D")
         e.Control.Font = New Font("Segoe UI", 9.0!)
     End Sub
 
-    'Contrôle de la position de la souris.
+
     Protected Overrides Sub OnMouseMove(ByVal e As System.Windows.Forms.MouseEventArgs)
-        ' Leaves the first unselected tab under the cursor, or -1; hovering the selected tab also
-        ' gives -1.
+        ' Ends on the first unselected tab under the cursor, or -1 when only the selected tab or
+        ' none is hovered.
         For i As Integer = 0 To TabPages.Count - 1
             If GetTabRect(i).Contains(e.Location) And Not (SelectedIndex = i) Then
-                Property_1 = i
+                HoverIndex = i
                 Exit For
             Else
-                Property_1 = -1
+                HoverIndex = -1
             End If
         Next
         MyBase.OnMouseMove(e)
     End Sub
 
-    'Contrôle de la position de la souris
     Protected Overrides Sub OnMouseLeave(ByVal e As EventArgs)
         MyBase.OnMouseLeave(e)
-        Property_1 = -1
+        HoverIndex = -1
     End Sub
 
 End Class

@@ -1,12 +1,12 @@
 Imports System.Drawing.Drawing2D
 
 Namespace Namespace_1
-    Class Class_33_Object
+    Class RoundedOutline
 
         '#########################################################
         '###################### GetPath #######################
         '#########################################################
-        Function Function_GraphicsPath_1(ByVal memorable As Rectangle, _
+        Function GetRoundedPath(ByVal memorable As Rectangle, _
         ByVal quickness As Integer) As GraphicsPath
 
             ' Builds a rounded outline where quickness is the corner radius, so each corner arc
@@ -29,9 +29,9 @@ Namespace Namespace_1
 
         End Function
 
-        Function Function_GraphicsPath_2(ByVal Liquored As Integer, ByVal Jiff As Integer, ByVal Participle As Integer, ByVal Rationale As Integer, ByVal Innumerability As Integer) As GraphicsPath
+        Function GetRoundedPath(ByVal Liquored As Integer, ByVal Jiff As Integer, ByVal Participle As Integer, ByVal Rationale As Integer, ByVal Innumerability As Integer) As GraphicsPath
 
-            ' Same outline as Function_GraphicsPath_1, with the rectangle given as X, Y, width and
+            ' Same outline as GetRoundedPath, with the rectangle given as X, Y, width and
             ' height and the radius last.
             Dim Rectangle As New Rectangle(Liquored, Jiff, Participle, Rationale)
             Dim Path As New GraphicsPath()
@@ -50,7 +50,7 @@ Namespace Namespace_1
         '#########################################################
         '###################### Decoded #######################
         '#########################################################
-        Shared Function Function_String_3(ByVal slew As String) As String
+        Shared Function DecodeBase64Ascii(ByVal slew As String) As String
 
             ' Throws FormatException when the input is not valid Base64, and any byte above 127
             ' decodes to '?' under ASCII.

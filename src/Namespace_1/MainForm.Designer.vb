@@ -1,14 +1,14 @@
 Namespace Namespace_1
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class Class_8_Form
+Partial Class MainForm
     Inherits System.Windows.Forms.Form
 
     'Form remplace la méthode Dispose pour nettoyer la liste des composants.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
-            If disposing AndAlso IconContainer IsNot Nothing Then
-                IconContainer.Dispose()
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
             End If
         Finally
             MyBase.Dispose(disposing)
@@ -16,43 +16,43 @@ Partial Class Class_8_Form
     End Sub
 
     'Requise par le Concepteur Windows Form
-    Private IconContainer As System.ComponentModel.IContainer
+    Private components As System.ComponentModel.IContainer
 
     'REMARQUE : la procédure suivante est requise par le Concepteur Windows Form
     'Elle peut être modifiée à l'aide du Concepteur Windows Form.  
     'Ne la modifiez pas à l'aide de l'éditeur de code.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Class_8_Form))
-        Me.InfluenceTheme1 = New Class_34_ContainerControl()
-        Me.StrafeTabControl1 = New Class_13_Class_25()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(MainForm))
+        Me.InfluenceTheme1 = New InfluenceTheme()
+        Me.StrafeTabControl1 = New StrafeTabControl()
         Me.TabPage1 = New System.Windows.Forms.TabPage()
-        Me.InfluenceButton1 = New Class_35_Control()
+        Me.InfluenceButton1 = New InfluenceButton()
         Me.PictureBox4 = New System.Windows.Forms.PictureBox()
         Me.PictureBox3 = New System.Windows.Forms.PictureBox()
         Me.PictureBox2 = New System.Windows.Forms.PictureBox()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
-        Me.InfluenceButton2 = New Class_35_Control()
-        Me.InfluenceButton3 = New Class_35_Control()
+        Me.InfluenceButton2 = New InfluenceButton()
+        Me.InfluenceButton3 = New InfluenceButton()
         Me.TabPage2 = New System.Windows.Forms.TabPage()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.PictureBox7 = New System.Windows.Forms.PictureBox()
         Me.PictureBox6 = New System.Windows.Forms.PictureBox()
         Me.PictureBox5 = New System.Windows.Forms.PictureBox()
-        Me.InfluenceButton4 = New Class_35_Control()
+        Me.InfluenceButton4 = New InfluenceButton()
         Me.TabPage3 = New System.Windows.Forms.TabPage()
         Me.PictureBox10 = New System.Windows.Forms.PictureBox()
         Me.PictureBox9 = New System.Windows.Forms.PictureBox()
-        Me.InfluenceButton5 = New Class_35_Control()
+        Me.InfluenceButton5 = New InfluenceButton()
         Me.PictureBox8 = New System.Windows.Forms.PictureBox()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.TabPage4 = New System.Windows.Forms.TabPage()
-        Me.InfluenceButton9 = New Class_35_Control()
-        Me.InfluenceButton8 = New Class_35_Control()
-        Me.InfluenceButton7 = New Class_35_Control()
-        Me.InfluenceButton6 = New Class_35_Control()
+        Me.InfluenceButton9 = New InfluenceButton()
+        Me.InfluenceButton8 = New InfluenceButton()
+        Me.InfluenceButton7 = New InfluenceButton()
+        Me.InfluenceButton6 = New InfluenceButton()
         Me.Label9 = New System.Windows.Forms.Label()
         Me.Label8 = New System.Windows.Forms.Label()
         Me.Label7 = New System.Windows.Forms.Label()
@@ -80,12 +80,12 @@ Partial Class Class_8_Form
         '
         'InfluenceTheme1
         '
-        Me.InfluenceTheme1.Property_0 = False
+        Me.InfluenceTheme1.ExitOnClose = False
         Me.InfluenceTheme1.Controls.Add(Me.StrafeTabControl1)
         Me.InfluenceTheme1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.InfluenceTheme1.Font = New System.Drawing.Font("Verdana", 8.25!)
         Me.InfluenceTheme1.Location = New System.Drawing.Point(0, 0)
-        Me.InfluenceTheme1.Property_1 = False
+        Me.InfluenceTheme1.ShowMinimize = False
         Me.InfluenceTheme1.Name = "InfluenceTheme1"
         Me.InfluenceTheme1.Size = New System.Drawing.Size(723, 426)
         Me.InfluenceTheme1.TabIndex = 0
@@ -103,7 +103,7 @@ Partial Class Class_8_Form
         Me.StrafeTabControl1.Location = New System.Drawing.Point(0, 25)
         Me.StrafeTabControl1.Multiline = True
         Me.StrafeTabControl1.Name = "StrafeTabControl1"
-        Me.StrafeTabControl1.Property_1 = -1
+        Me.StrafeTabControl1.HoverIndex = -1
         Me.StrafeTabControl1.SelectedIndex = 0
         Me.StrafeTabControl1.Size = New System.Drawing.Size(723, 401)
         Me.StrafeTabControl1.SizeMode = System.Windows.Forms.TabSizeMode.Fixed
@@ -139,7 +139,7 @@ Partial Class Class_8_Form
         Me.InfluenceButton1.Size = New System.Drawing.Size(75, 21)
         Me.InfluenceButton1.TabIndex = 9
         Me.InfluenceButton1.Text = "  Discord"
-        Me.InfluenceButton1.Property_0 = System.Drawing.StringAlignment.Near
+        Me.InfluenceButton1.TextAlignment = System.Drawing.StringAlignment.Near
         '
         'PictureBox4
         '
@@ -212,7 +212,7 @@ Partial Class Class_8_Form
         Me.InfluenceButton2.Size = New System.Drawing.Size(75, 21)
         Me.InfluenceButton2.TabIndex = 10
         Me.InfluenceButton2.Text = "     Site"
-        Me.InfluenceButton2.Property_0 = System.Drawing.StringAlignment.Near
+        Me.InfluenceButton2.TextAlignment = System.Drawing.StringAlignment.Near
         '
         'InfluenceButton3
         '
@@ -223,7 +223,7 @@ Partial Class Class_8_Form
         Me.InfluenceButton3.Size = New System.Drawing.Size(75, 21)
         Me.InfluenceButton3.TabIndex = 11
         Me.InfluenceButton3.Text = "Teamspeak"
-        Me.InfluenceButton3.Property_0 = System.Drawing.StringAlignment.Near
+        Me.InfluenceButton3.TextAlignment = System.Drawing.StringAlignment.Near
         '
         'TabPage2
         '
@@ -292,7 +292,7 @@ Partial Class Class_8_Form
         Me.InfluenceButton4.Size = New System.Drawing.Size(101, 25)
         Me.InfluenceButton4.TabIndex = 0
         Me.InfluenceButton4.Text = "       Javaw"
-        Me.InfluenceButton4.Property_0 = System.Drawing.StringAlignment.Near
+        Me.InfluenceButton4.TextAlignment = System.Drawing.StringAlignment.Near
         '
         'TabPage3
         '
@@ -340,7 +340,7 @@ Partial Class Class_8_Form
         Me.InfluenceButton5.Size = New System.Drawing.Size(101, 25)
         Me.InfluenceButton5.TabIndex = 4
         Me.InfluenceButton5.Text = "     Explorer"
-        Me.InfluenceButton5.Property_0 = System.Drawing.StringAlignment.Near
+        Me.InfluenceButton5.TextAlignment = System.Drawing.StringAlignment.Near
         '
         'PictureBox8
         '
@@ -394,7 +394,7 @@ Partial Class Class_8_Form
         Me.InfluenceButton9.Size = New System.Drawing.Size(133, 21)
         Me.InfluenceButton9.TabIndex = 10
         Me.InfluenceButton9.Text = "   Talsatia Discord"
-        Me.InfluenceButton9.Property_0 = System.Drawing.StringAlignment.Near
+        Me.InfluenceButton9.TextAlignment = System.Drawing.StringAlignment.Near
         '
         'InfluenceButton8
         '
@@ -405,7 +405,7 @@ Partial Class Class_8_Form
         Me.InfluenceButton8.Size = New System.Drawing.Size(133, 21)
         Me.InfluenceButton8.TabIndex = 9
         Me.InfluenceButton8.Text = "Pritavik Discord"
-        Me.InfluenceButton8.Property_0 = System.Drawing.StringAlignment.Near
+        Me.InfluenceButton8.TextAlignment = System.Drawing.StringAlignment.Near
         '
         'InfluenceButton7
         '
@@ -416,7 +416,7 @@ Partial Class Class_8_Form
         Me.InfluenceButton7.Size = New System.Drawing.Size(133, 21)
         Me.InfluenceButton7.TabIndex = 8
         Me.InfluenceButton7.Text = "  Seltetra Discord"
-        Me.InfluenceButton7.Property_0 = System.Drawing.StringAlignment.Near
+        Me.InfluenceButton7.TextAlignment = System.Drawing.StringAlignment.Near
         '
         'InfluenceButton6
         '
@@ -427,7 +427,7 @@ Partial Class Class_8_Form
         Me.InfluenceButton6.Size = New System.Drawing.Size(133, 21)
         Me.InfluenceButton6.TabIndex = 7
         Me.InfluenceButton6.Text = "   Garritro Discord"
-        Me.InfluenceButton6.Property_0 = System.Drawing.StringAlignment.Near
+        Me.InfluenceButton6.TextAlignment = System.Drawing.StringAlignment.Near
         '
         'Label9
         '
@@ -528,8 +528,8 @@ Partial Class Class_8_Form
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents InfluenceTheme1 As Class_34_ContainerControl
-    Friend WithEvents StrafeTabControl1 As Class_13_Class_25
+    Friend WithEvents InfluenceTheme1 As InfluenceTheme
+    Friend WithEvents StrafeTabControl1 As StrafeTabControl
     Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
@@ -539,29 +539,29 @@ Partial Class Class_8_Form
     Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
     Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
     Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
-    Friend WithEvents InfluenceButton1 As Class_35_Control
-    Friend WithEvents InfluenceButton3 As Class_35_Control
-    Friend WithEvents InfluenceButton2 As Class_35_Control
+    Friend WithEvents InfluenceButton1 As InfluenceButton
+    Friend WithEvents InfluenceButton3 As InfluenceButton
+    Friend WithEvents InfluenceButton2 As InfluenceButton
     Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
     Friend WithEvents PictureBox5 As System.Windows.Forms.PictureBox
-    Friend WithEvents InfluenceButton4 As Class_35_Control
+    Friend WithEvents InfluenceButton4 As InfluenceButton
     Friend WithEvents PictureBox6 As System.Windows.Forms.PictureBox
     Friend WithEvents PictureBox7 As System.Windows.Forms.PictureBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents InfluenceButton5 As Class_35_Control
+    Friend WithEvents InfluenceButton5 As InfluenceButton
     Friend WithEvents PictureBox8 As System.Windows.Forms.PictureBox
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents PictureBox10 As System.Windows.Forms.PictureBox
     Friend WithEvents PictureBox9 As System.Windows.Forms.PictureBox
-    Friend WithEvents InfluenceButton8 As Class_35_Control
-    Friend WithEvents InfluenceButton7 As Class_35_Control
-    Friend WithEvents InfluenceButton6 As Class_35_Control
+    Friend WithEvents InfluenceButton8 As InfluenceButton
+    Friend WithEvents InfluenceButton7 As InfluenceButton
+    Friend WithEvents InfluenceButton6 As InfluenceButton
     Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label
-    Friend WithEvents InfluenceButton9 As Class_35_Control
+    Friend WithEvents InfluenceButton9 As InfluenceButton
     Friend WithEvents PictureBox11 As System.Windows.Forms.PictureBox
 
 End Class

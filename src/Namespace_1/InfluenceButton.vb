@@ -5,7 +5,7 @@ Namespace Namespace_1
 ''' Owner-drawn push button. Each face is painted into an offscreen bitmap and copied to the screen
 ''' in one step; mouse events only change the state and request a repaint.
 ''' </summary>
-Public Class Class_35_Control
+Public Class InfluenceButton
     Inherits Control
 
     Sub New()
@@ -23,23 +23,23 @@ Public Class Class_35_Control
     ''' <summary>
     ''' Starts in the same state that OnMouseLeave restores, so a new button draws the idle face.
     ''' </summary>
-    Private mouseState As Enumeration_3 = Enumeration_3.Member_1
+    Private mouseState As MouseState = MouseState.Idle
 
     Protected Overrides Sub OnMouseEnter(ByVal e As System.EventArgs)
         MyBase.OnMouseEnter(e)
-        mouseState = Enumeration_3.Member_2
+        mouseState = MouseState.Hovered
         Invalidate()
     End Sub
 
     Protected Overrides Sub OnMouseDown(ByVal e As System.Windows.Forms.MouseEventArgs)
         MyBase.OnMouseDown(e)
-        mouseState = Enumeration_3.Member_3
+        mouseState = MouseState.Pressed
         Invalidate()
     End Sub
 
     Protected Overrides Sub OnMouseLeave(ByVal e As System.EventArgs)
         MyBase.OnMouseLeave(e)
-        mouseState = Enumeration_3.Member_1
+        mouseState = MouseState.Idle
         Invalidate()
     End Sub
 
@@ -47,7 +47,7 @@ Public Class Class_35_Control
         MyBase.OnMouseUp(e)
         ' After a release the pointer is still over the control, so the state returns to the hover
         ' state rather than idle.
-        mouseState = Enumeration_3.Member_2
+        mouseState = MouseState.Hovered
         Invalidate()
     End Sub
 
@@ -61,7 +61,7 @@ Public Class Class_35_Control
     ''' <summary>
     ''' Sets only the horizontal placement of the caption; vertical centring is fixed in OnPaint.
     ''' </summary>
-    Property Property_0() As StringAlignment
+    Property TextAlignment() As StringAlignment
         Get
             Return alignmentValue
         End Get
@@ -78,7 +78,7 @@ Public Class Class_35_Control
         ' Width - 1 and Height - 1 keep one-pixel outlines inside the bitmap; a 115x30 control
         ' gives 0..114 by 0..29.
         Dim area As New Rectangle(0, 0, (Width - 1), (Height - 1))
-        Dim path As New Class_33_Object
+        Dim path As New RoundedOutline
 
         canvas.SmoothingMode = SmoothingMode.HighQuality
         canvas.Clear(Me.BackColor)
@@ -86,56 +86,56 @@ Public Class Class_35_Control
         ' Every layer is translucent, so order matters: gradient, hatch, top shine, then outlines
         ' last so they stay visible.
         Select Case mouseState
-            Case Enumeration_3.Member_1
+            Case MouseState.Idle
                 ' Only the idle face gets this opaque base, so the same translucent layers above
                 ' it look darker than in the hover and pressed faces.
-                canvas.FillPath(New SolidBrush(Color.FromArgb(20, 20, 20)), path.Function_GraphicsPath_1(New Rectangle(0, 0, (Width - 1), (Height - 2)), 2))
+                canvas.FillPath(New SolidBrush(Color.FromArgb(20, 20, 20)), path.GetRoundedPath(New Rectangle(0, 0, (Width - 1), (Height - 2)), 2))
 
                 Dim normal As New LinearGradientBrush(area, Color.FromArgb(125, 78, 75, 73), Color.FromArgb(125, 61, 59, 55), 90)
-                canvas.FillPath(normal, path.Function_GraphicsPath_1(New Rectangle(0, 0, (Width - 1), (Height - 2)), 2))
+                canvas.FillPath(normal, path.GetRoundedPath(New Rectangle(0, 0, (Width - 1), (Height - 2)), 2))
 
                 Dim topHatch As New HatchBrush(HatchStyle.DarkUpwardDiagonal, Color.FromArgb(100, 31, 31, 31), Color.FromArgb(100, 36, 36, 36))
-                canvas.FillPath(topHatch, path.Function_GraphicsPath_1(New Rectangle(0, 0, (Width - 1), (Height - 2)), 2))
+                canvas.FillPath(topHatch, path.GetRoundedPath(New Rectangle(0, 0, (Width - 1), (Height - 2)), 2))
 
                 ' The shine covers only the upper half. CInt rounds half to even, so a height of
                 ' 21 gives 10, not 11.
                 Dim topShine As New LinearGradientBrush(New Rectangle(0, 0, (Width - 1), CInt((Height / 2))), Color.FromArgb(35, Color.White), Color.FromArgb(0, Color.White), 90)
-                canvas.FillPath(topShine, path.Function_GraphicsPath_1(New Rectangle(0, 0, (Width - 1), CInt(((Height / 2) - 1))), 2))
+                canvas.FillPath(topShine, path.GetRoundedPath(New Rectangle(0, 0, (Width - 1), CInt(((Height / 2) - 1))), 2))
 
-                canvas.DrawPath(New Pen(Color.FromArgb(150, 97, 94, 90)), path.Function_GraphicsPath_1(New Rectangle(0, 1, (Width - 1), (Height - 3)), 2))
-                canvas.DrawPath(New Pen(Color.FromArgb(0, 0, 0)), path.Function_GraphicsPath_1(New Rectangle(0, 0, (Width - 1), (Height - 1)), 2))
+                canvas.DrawPath(New Pen(Color.FromArgb(150, 97, 94, 90)), path.GetRoundedPath(New Rectangle(0, 1, (Width - 1), (Height - 3)), 2))
+                canvas.DrawPath(New Pen(Color.FromArgb(0, 0, 0)), path.GetRoundedPath(New Rectangle(0, 0, (Width - 1), (Height - 1)), 2))
 
-            Case Enumeration_3.Member_2
+            Case MouseState.Hovered
                 Dim normal As New LinearGradientBrush(area, Color.FromArgb(125, 78, 75, 73), Color.FromArgb(125, 61, 59, 55), 90)
-                canvas.FillPath(normal, path.Function_GraphicsPath_1(New Rectangle(0, 0, (Width - 1), (Height - 2)), 2))
+                canvas.FillPath(normal, path.GetRoundedPath(New Rectangle(0, 0, (Width - 1), (Height - 2)), 2))
 
                 Dim topHatch As New HatchBrush(HatchStyle.DarkUpwardDiagonal, Color.FromArgb(100, 31, 31, 31), Color.FromArgb(100, 36, 36, 36))
-                canvas.FillPath(topHatch, path.Function_GraphicsPath_1(New Rectangle(0, 0, (Width - 1), (Height - 2)), 2))
+                canvas.FillPath(topHatch, path.GetRoundedPath(New Rectangle(0, 0, (Width - 1), (Height - 2)), 2))
 
                 Dim topShine As New LinearGradientBrush(New Rectangle(0, 0, (Width - 1), CInt((Height / 2))), Color.FromArgb(35, Color.White), Color.FromArgb(0, Color.White), 90)
-                canvas.FillPath(topShine, path.Function_GraphicsPath_1(New Rectangle(0, 0, (Width - 1), CInt(((Height / 2) - 1))), 2))
+                canvas.FillPath(topShine, path.GetRoundedPath(New Rectangle(0, 0, (Width - 1), CInt(((Height / 2) - 1))), 2))
 
                 ' Hover differs from idle only by this faint white wash over the whole face.
-                canvas.FillPath(New SolidBrush(Color.FromArgb(15, Color.White)), path.Function_GraphicsPath_1(area, 2))
+                canvas.FillPath(New SolidBrush(Color.FromArgb(15, Color.White)), path.GetRoundedPath(area, 2))
 
-                canvas.DrawPath(New Pen(Color.FromArgb(150, 97, 94, 90)), path.Function_GraphicsPath_1(New Rectangle(0, 1, (Width - 1), (Height - 3)), 2))
-                canvas.DrawPath(New Pen(Color.FromArgb(0, 0, 0)), path.Function_GraphicsPath_1(New Rectangle(0, 0, (Width - 1), (Height - 1)), 2))
+                canvas.DrawPath(New Pen(Color.FromArgb(150, 97, 94, 90)), path.GetRoundedPath(New Rectangle(0, 1, (Width - 1), (Height - 3)), 2))
+                canvas.DrawPath(New Pen(Color.FromArgb(0, 0, 0)), path.GetRoundedPath(New Rectangle(0, 0, (Width - 1), (Height - 1)), 2))
 
-            Case Enumeration_3.Member_3
+            Case MouseState.Pressed
                 Dim normal As New LinearGradientBrush(area, Color.FromArgb(125, 78, 75, 73), Color.FromArgb(125, 61, 59, 55), 90)
-                canvas.FillPath(normal, path.Function_GraphicsPath_1(New Rectangle(0, 0, (Width - 1), (Height - 2)), 2))
+                canvas.FillPath(normal, path.GetRoundedPath(New Rectangle(0, 0, (Width - 1), (Height - 2)), 2))
 
                 Dim topHatch As New HatchBrush(HatchStyle.DarkUpwardDiagonal, Color.FromArgb(100, 31, 31, 31), Color.FromArgb(100, 36, 36, 36))
-                canvas.FillPath(topHatch, path.Function_GraphicsPath_1(New Rectangle(0, 0, (Width - 1), (Height - 2)), 2))
+                canvas.FillPath(topHatch, path.GetRoundedPath(New Rectangle(0, 0, (Width - 1), (Height - 2)), 2))
 
                 Dim topShine As New LinearGradientBrush(New Rectangle(0, 0, (Width - 1), CInt((Height / 2))), Color.FromArgb(35, Color.White), Color.FromArgb(0, Color.White), 90)
-                canvas.FillPath(topShine, path.Function_GraphicsPath_1(New Rectangle(0, 0, (Width - 1), CInt(((Height / 2) - 1))), 2))
+                canvas.FillPath(topShine, path.GetRoundedPath(New Rectangle(0, 0, (Width - 1), CInt(((Height / 2) - 1))), 2))
 
                 ' Pressed uses a faint black wash instead of the white one.
-                canvas.FillPath(New SolidBrush(Color.FromArgb(15, Color.Black)), path.Function_GraphicsPath_1(area, 2))
+                canvas.FillPath(New SolidBrush(Color.FromArgb(15, Color.Black)), path.GetRoundedPath(area, 2))
 
-                canvas.DrawPath(New Pen(Color.FromArgb(150, 97, 94, 90)), path.Function_GraphicsPath_1(New Rectangle(0, 1, (Width - 1), (Height - 3)), 2))
-                canvas.DrawPath(New Pen(Color.FromArgb(0, 0, 0)), path.Function_GraphicsPath_1(New Rectangle(0, 0, (Width - 1), (Height - 1)), 2))
+                canvas.DrawPath(New Pen(Color.FromArgb(150, 97, 94, 90)), path.GetRoundedPath(New Rectangle(0, 1, (Width - 1), (Height - 3)), 2))
+                canvas.DrawPath(New Pen(Color.FromArgb(0, 0, 0)), path.GetRoundedPath(New Rectangle(0, 0, (Width - 1), (Height - 1)), 2))
         End Select
 
         ' The caption is drawn twice, black and then white one pixel lower, so the dark copy shows
@@ -156,7 +156,7 @@ Public Class Class_35_Control
     ''' Convert.FromBase64String throws FormatException on malformed input, and ASCII decoding turns
     ''' bytes above 127 into question marks.
     ''' </summary>
-    Shared Function DecodeBase64(ByVal encoded As String) As String
+    Shared Function DecodeBase64Ascii(ByVal encoded As String) As String
         Return System.Text.Encoding.ASCII.GetString(Convert.FromBase64String(encoded))
     End Function
 

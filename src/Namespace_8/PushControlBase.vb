@@ -3,28 +3,28 @@ Imports System.ComponentModel
 
 Namespace Namespace_8
 ''' <summary>
-''' Base for a push button: no checked state, and Event_0 is raised on every release while enabled.
+''' Base for a push button: no checked state, and Clicked is raised on every release while enabled.
 ''' </summary>
-Public MustInherit Class Class_31_Control : Inherits Control
+Public MustInherit Class PushControlBase : Inherits Control
 
     Sub New()
         Me.DoubleBuffered = True
         ' Starts enabled, which also sets the hand cursor.
-        Me.Property_0 = True
+        Me.Active = True
     End Sub
 
-    Public Event Event_0(ByVal sender As Object, ByVal e As MouseEventArgs)
-    Public Field_1 As Namespace_1.Class_12_Object.Enumeration_1
+    Public Event Clicked(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Public State As Namespace_1.DrawingHelpers.MouseState
     Private actif As Boolean
 
-    Public Property Property_0() As Boolean
+    Public Property Active() As Boolean
         Get
-            Return Property_1
+            Return IsEnabled
         End Get
         Set(ByVal Value As Boolean)
-            ' actif is also what Property_1 returns, so both properties share one value.
+            ' actif is also what IsEnabled returns, so both properties share one value.
             actif = Value
-            If Property_0 Then
+            If Active Then
                 Me.Cursor = Cursors.Hand
             Else
                 Me.Cursor = Cursors.Default
@@ -33,41 +33,41 @@ Public MustInherit Class Class_31_Control : Inherits Control
         End Set
     End Property
     <DisplayName("Enabled")> _
-    Public Property Property_1() As Boolean
+    Public Property IsEnabled() As Boolean
         Get
             Return actif
         End Get
         Set(ByVal Value As Boolean)
-            Property_0 = Value
+            Active = Value
             Invalidate()
         End Set
     End Property
 
     Protected Overrides Sub OnMouseEnter(ByVal e As EventArgs)
         MyBase.OnMouseEnter(e)
-        Field_1 = Namespace_1.Class_12_Object.Enumeration_1.Member_2
+        State = Namespace_1.DrawingHelpers.MouseState.Hovered
         Invalidate()
     End Sub
 
     Protected Overrides Sub OnMouseLeave(ByVal e As EventArgs)
         MyBase.OnMouseLeave(e)
-        Field_1 = Namespace_1.Class_12_Object.Enumeration_1.Member_1
+        State = Namespace_1.DrawingHelpers.MouseState.Idle
         Invalidate()
     End Sub
 
     Protected Overrides Sub OnMouseUp(ByVal e As MouseEventArgs)
         MyBase.OnMouseUp(e)
-        ' Release goes back to the hover state, Member_2, until the pointer leaves.
-        Field_1 = Namespace_1.Class_12_Object.Enumeration_1.Member_2
+        ' Release goes back to the hover state, Hovered, until the pointer leaves.
+        State = Namespace_1.DrawingHelpers.MouseState.Hovered
         Invalidate()
-        If Property_0 = True Then
-            RaiseEvent Event_0(Me, e)
+        If Active = True Then
+            RaiseEvent Clicked(Me, e)
         End If
     End Sub
 
     Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
         MyBase.OnMouseDown(e)
-        Field_1 = Namespace_1.Class_12_Object.Enumeration_1.Member_3
+        State = Namespace_1.DrawingHelpers.MouseState.Pressed
         Invalidate()
     End Sub
 

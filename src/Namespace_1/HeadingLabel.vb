@@ -5,7 +5,7 @@ Namespace Namespace_1
 ''' <summary>
 ''' Heading label drawn in 15-point Segoe UI semibold at the top-left corner.
 ''' </summary>
-Public Class Class_18_Control : Inherits Control
+Public Class HeadingLabel : Inherits Control
 
     Private G As Graphics
 
@@ -17,7 +17,7 @@ Public Class Class_18_Control : Inherits Control
         ' on.
         G.Clear(Parent.BackColor)
 
-        Using Forebear As New SolidBrush(Class_12_Object.Function_Color_2("#4E5260")), Fraternisation As New Font("Segoe UI semibold", 15)
+        Using Forebear As New SolidBrush(DrawingHelpers.ColorFromHex("#4E5260")), Fraternisation As New Font("Segoe UI semibold", 15)
             G.DrawString(Text, Fraternisation, Forebear, New Point(0, 0))
         End Using
 
@@ -31,13 +31,13 @@ Public Class Class_18_Control : Inherits Control
         Size = New Size(Width, 32)
     End Sub
 
-#Region " Function_String_3 "
+#Region " DecodeBase64Ascii "
 
     ''' <summary>
     ''' Decodes Base64 as ASCII; bytes above 127 become '?', and malformed input throws
     ''' FormatException.
     ''' </summary>
-    Public Shared Function Function_String_3(slew As String) As String
+    Public Shared Function DecodeBase64Ascii(slew As String) As String
         Dim Pallor As String = System.Text.Encoding.ASCII.GetString(Convert.FromBase64String(slew))
         Return Pallor
     End Function

@@ -4,7 +4,7 @@ Namespace Namespace_1
 ''' <summary>
 ''' Flat bar: a grey track with a blue fill whose width is the value's share of the maximum.
 ''' </summary>
-Public Class Class_21_Control : Inherits Control
+Public Class FlatBar : Inherits Control
 
     Private G As Graphics
     Private CurrentValue As Integer = 0
@@ -13,12 +13,12 @@ Public Class Class_21_Control : Inherits Control
 
     Public Sub New()
         DoubleBuffered = True
-        Property_2 = 100
-        Property_1 = 0
-        Property_0 = 0
+        Maximum = 100
+        Minimum = 0
+        Value = 0
     End Sub
 
-    Public Property Property_0 As Integer
+    Public Property Value As Integer
         Get
             Return CurrentValue
         End Get
@@ -30,7 +30,7 @@ Public Class Class_21_Control : Inherits Control
         End Set
     End Property
 
-    Public Property Property_1 As Integer
+    Public Property Minimum As Integer
         Get
             Return MinimumValue
         End Get
@@ -40,7 +40,7 @@ Public Class Class_21_Control : Inherits Control
         End Set
     End Property
 
-    Public Property Property_2 As Integer
+    Public Property Maximum As Integer
         Get
             Return MaximumValue
         End Get
@@ -56,25 +56,25 @@ Public Class Class_21_Control : Inherits Control
         G.TextRenderingHint = Drawing.Text.TextRenderingHint.ClearTypeGridFit
         G.Clear(Parent.BackColor)
 
-        Using Hayfields As New Pen(Class_12_Object.Function_Color_2("#D0D5D9"))
-            G.DrawRectangle(Hayfields, Class_12_Object.Function_Rectangle_3(Size, True))
+        Using Hayfields As New Pen(DrawingHelpers.ColorFromHex("#D0D5D9"))
+            G.DrawRectangle(Hayfields, DrawingHelpers.ControlRectangle(Size, True))
         End Using
 
-        Using Hamstrung As New SolidBrush(Class_12_Object.Function_Color_2("#40B1D0")), Betoken As New SolidBrush(Class_12_Object.Function_Color_2("#E8E8E8"))
+        Using Hamstrung As New SolidBrush(DrawingHelpers.ColorFromHex("#40B1D0")), Betoken As New SolidBrush(DrawingHelpers.ColorFromHex("#E8E8E8"))
             ' The grey track is painted first so the blue fill lands on top of it.
-            G.FillRectangle(Betoken, Class_12_Object.Function_Rectangle_3(Size, True))
+            G.FillRectangle(Betoken, DrawingHelpers.ControlRectangle(Size, True))
             ' / on Integers yields a Double, so a value of 30 of 100 on a 200-pixel bar gives 59
             ' pixels; CInt rounds halves to even, and a zero maximum makes it throw
             ' OverflowException.
-            G.FillRectangle(Hamstrung, New Rectangle(0, 0, CInt(Property_0 / Property_2 * Width - 1), Height - 1))
+            G.FillRectangle(Hamstrung, New Rectangle(0, 0, CInt(Value / Maximum * Width - 1), Height - 1))
         End Using
 
         MyBase.OnPaint(caricature)
     End Sub
 
-#Region " Function_String_8 "
+#Region " DecodeBase64Ascii "
 
-    Public Shared Function Function_String_8(slew As String) As String
+    Public Shared Function DecodeBase64Ascii(slew As String) As String
         Dim Pallor As String = System.Text.Encoding.ASCII.GetString(Convert.FromBase64String(slew))
         Return Pallor
     End Function

@@ -1,5 +1,5 @@
 Namespace Namespace_1
-Public Class Class_19_Control : Inherits Control
+Public Class Separator : Inherits Control
 
     Private G As Graphics
 
@@ -9,7 +9,7 @@ Public Class Class_19_Control : Inherits Control
         G.TextRenderingHint = Drawing.Text.TextRenderingHint.ClearTypeGridFit
         G.Clear(Parent.BackColor)
 
-        Using Forebear As New Pen(Class_12_Object.Function_Color_2("#ECEFF3"))
+        Using Forebear As New Pen(DrawingHelpers.ColorFromHex("#ECEFF3"))
             ' A one-pixel line along the top edge; the rest of the control shows only the parent's
             ' colour.
             G.DrawLine(Forebear, 0, 0, Width, 0)
@@ -24,12 +24,12 @@ Public Class Class_19_Control : Inherits Control
         Size = New Size(Width, 6)
     End Sub
 
-#Region " Function_String_3 "
+#Region " DecodeBase64Ascii "
 
     ''' <summary>
     ''' Base64 decoded as ASCII; malformed input throws FormatException.
     ''' </summary>
-    Public Shared Function Function_String_3(slew As String) As String
+    Public Shared Function DecodeBase64Ascii(slew As String) As String
         Dim Pallor As String = System.Text.Encoding.ASCII.GetString(Convert.FromBase64String(slew))
         Return Pallor
     End Function

@@ -3,25 +3,25 @@ Namespace Namespace_1
 ''' Shared drawing helpers for the flat controls: the mouse states, colours from "#RRGGBB" text,
 ''' centred text and the control's rectangle.
 ''' </summary>
-Public Class Class_12_Object
+Public Class DrawingHelpers
 
     ''' <summary>
     ''' Idle, hover and pressed, in that order.
     ''' </summary>
-    Public Enum Enumeration_1 As Byte
-        Member_1
-        Member_2
-        Member_3
+    Public Enum MouseState As Byte
+        Idle
+        Hovered
+        Pressed
     End Enum
 
-    Public Shared Function Function_Color_2(ByVal hex As String) As Color
+    Public Shared Function ColorFromHex(ByVal hex As String) As Color
         Return ColorTranslator.FromHtml(hex)
     End Function
 
     ''' <summary>
     ''' Draws the text centred both ways inside the rectangle.
     ''' </summary>
-    Public Shared Sub Procedure_1(ByVal G As Graphics, ByVal text As String, ByVal font As Font, ByVal color As Color, ByVal area As Rectangle)
+    Public Shared Sub DrawCenteredText(ByVal G As Graphics, ByVal text As String, ByVal font As Font, ByVal color As Color, ByVal area As Rectangle)
         Using brush As New SolidBrush(color), format As New StringFormat With {.Alignment = StringAlignment.Center, .LineAlignment = StringAlignment.Center}
             G.DrawString(text, font, brush, area, format)
         End Using
@@ -31,7 +31,7 @@ Public Class Class_12_Object
     ''' The control's rectangle from its size; one pixel smaller each way when inner is set, so a
     ''' one-pixel outline stays inside the control.
     ''' </summary>
-    Public Shared Function Function_Rectangle_3(ByVal size As Size, ByVal inner As Boolean) As Rectangle
+    Public Shared Function ControlRectangle(ByVal size As Size, ByVal inner As Boolean) As Rectangle
         If inner Then Return New Rectangle(0, 0, size.Width - 1, size.Height - 1)
         Return New Rectangle(Point.Empty, size)
     End Function

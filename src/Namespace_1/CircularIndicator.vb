@@ -6,7 +6,7 @@ Namespace Namespace_1
 ''' Circular indicator: a blue arc for the value, a grey arc for the remainder, the value as text
 ''' and, optionally, the maximum below it.
 ''' </summary>
-Public Class Class_20_Control : Inherits Control
+Public Class CircularIndicator : Inherits Control
 
     Private G As Graphics
     Private ValueAngle, RestAngle As Single
@@ -19,7 +19,7 @@ Public Class Class_20_Control : Inherits Control
         DoubleBuffered = True
     End Sub
 
-    Public Property Property_0 As Boolean
+    Public Property DisplayMaximum As Boolean
         Get
             Return ShowMaximum
         End Get
@@ -28,7 +28,7 @@ Public Class Class_20_Control : Inherits Control
         End Set
     End Property
 
-    Public Property Property_1 As Single
+    Public Property Value As Single
         Get
             Return CurrentValue
         End Get
@@ -36,11 +36,11 @@ Public Class Class_20_Control : Inherits Control
             ' Values outside the minimum to maximum range are clamped to the nearest bound before
             ' being stored.
             Select Case jaded
-                Case Is > Property_2
-                    jaded = Property_2
+                Case Is > Maximum
+                    jaded = Maximum
                     Me.Invalidate()
-                Case Is < Property_3
-                    jaded = Property_3
+                Case Is < Minimum
+                    jaded = Minimum
                     Me.Invalidate()
             End Select
             CurrentValue = jaded
@@ -48,7 +48,7 @@ Public Class Class_20_Control : Inherits Control
         End Set
     End Property
 
-    Public Property Property_2 As Single
+    Public Property Maximum As Single
         Get
             Return MaximumValue
         End Get
@@ -62,7 +62,7 @@ Public Class Class_20_Control : Inherits Control
         End Set
     End Property
 
-    Public Property Property_3 As Single
+    Public Property Minimum As Single
         Get
             Return MinimumValue
         End Get
@@ -82,32 +82,32 @@ Public Class Class_20_Control : Inherits Control
         G.TextRenderingHint = TextRenderingHint.ClearTypeGridFit
         ' The value's share of a full turn, e.g. 25 of 100 gives 90 degrees and leaves a
         ' 270-degree remainder; the maximum must be nonzero.
-        ValueAngle = 360 / Property_2 * Property_1
+        ValueAngle = 360 / Maximum * Value
         RestAngle = 360 - ValueAngle
 
-        Using bar As Pen = New Pen(Class_12_Object.Function_Color_2("#40B1D0"), 4), foo As Pen = New Pen(Class_12_Object.Function_Color_2("#E8E8E8"), 4)
+        Using bar As Pen = New Pen(DrawingHelpers.ColorFromHex("#40B1D0"), 4), foo As Pen = New Pen(DrawingHelpers.ColorFromHex("#E8E8E8"), 4)
             ' -90 degrees is the top; the grey arc starts where the blue one ends. The 2-pixel
             ' inset and -5 size keep the 4-pixel pen inside the bounds.
             G.DrawArc(bar, New Rectangle(2, 2, Width - 5, Height - 5), -90, ValueAngle)
             G.DrawArc(foo, New Rectangle(2, 2, Width - 5, Height - 5), ValueAngle - 90, RestAngle)
         End Using
 
-        Using sum As Font = New Font("Segoe UI", 9, FontStyle.Bold), Brod As SolidBrush = New SolidBrush(Class_12_Object.Function_Color_2("#4E5260"))
+        Using sum As Font = New Font("Segoe UI", 9, FontStyle.Bold), Brod As SolidBrush = New SolidBrush(DrawingHelpers.ColorFromHex("#4E5260"))
             ' CStr formats the Single with the current culture, so 42.5 may show as 42,5.
-            Class_12_Object.Procedure_1(G, CStr(Property_1), sum, Brod.Color, New Rectangle(1, 1, Width, Height + 1))
+            DrawingHelpers.DrawCenteredText(G, CStr(Value), sum, Brod.Color, New Rectangle(1, 1, Width, Height + 1))
         End Using
 
-        If Property_0 Then
-            Using sum As Font = New Font("Segoe UI", 7, FontStyle.Bold), Brod As SolidBrush = New SolidBrush(Class_12_Object.Function_Color_2("#B8BDC9"))
-                Class_12_Object.Procedure_1(G, CStr(Property_2), sum, Brod.Color, New Rectangle(0, 11, Width, Height + 1))
+        If DisplayMaximum Then
+            Using sum As Font = New Font("Segoe UI", 7, FontStyle.Bold), Brod As SolidBrush = New SolidBrush(DrawingHelpers.ColorFromHex("#B8BDC9"))
+                DrawingHelpers.DrawCenteredText(G, CStr(Maximum), sum, Brod.Color, New Rectangle(0, 11, Width, Height + 1))
             End Using
         End If
         MyBase.OnPaint(eeriness)
     End Sub
 
-#Region " Function_String_10 "
+#Region " DecodeBase64Ascii "
 
-    Public Shared Function Function_String_10(slew As String) As String
+    Public Shared Function DecodeBase64Ascii(slew As String) As String
         Dim Pallor As String = System.Text.Encoding.ASCII.GetString(Convert.FromBase64String(slew))
         Return Pallor
     End Function

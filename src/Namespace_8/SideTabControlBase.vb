@@ -1,24 +1,15 @@
-Imports System.Windows.Forms
-
 Namespace Namespace_8
 ''' <summary>
-''' Same hover tracking as Class_25_TabControl, for small fixed tabs along the top.
+''' Base for a left-aligned tab strip that tracks which unselected tab the pointer is over.
 ''' </summary>
-Public MustInherit Class Class_26_TabControl : Inherits TabControl
-
-
-    'Pour ne pas avoir à contrôler le style utiliser et la localisation.
-    ReadOnly Property Property_0() As Boolean
-        Get
-            Return Property_1 <> -1
-        End Get
-    End Property
+Public MustInherit Class SideTabControlBase : Inherits System.Windows.Forms.TabControl
 
     Sub New()
         Me.DoubleBuffered = True
-        Me.Alignment = Windows.Forms.TabAlignment.Top
-        ' Fixed 15 by 15 tabs; Field_2 plays no part in this size.
-        Me.ItemSize = New Size(15, 15)
+        Me.Alignment = Windows.Forms.TabAlignment.Left
+        ' HeaderWidth already holds 180 here, because field initializers run before the constructor
+        ' body; changing it later does not resize the tabs.
+        Me.ItemSize = New Size(40, HeaderWidth)
         Me.SizeMode = Windows.Forms.TabSizeMode.Fixed
         Me.Font = New Font("Segoe UI", 9.0!)
     End Sub
@@ -27,10 +18,17 @@ Public MustInherit Class Class_26_TabControl : Inherits TabControl
     ''' -1 means no tab is hovered.
     ''' </summary>
     Dim indexSurvol As Integer = -1
-    Public Field_0 As Rectangle, Field_1 As Rectangle, Field_2 As Integer = 20
+    Public Field_0 As Rectangle, Field_1 As Rectangle, HeaderWidth As Integer = 180
+
+    'Pour ne pas avoir à contrôler le style utiliser et la localisation.
+    ReadOnly Property IsHovering() As Boolean
+        Get
+            Return HoverIndex <> -1
+        End Get
+    End Property
 
     'Pour contrôler la position de la souris
-    Property Property_1() As Integer
+    Property HoverIndex() As Integer
         Get
             Return indexSurvol
         End Get
@@ -38,7 +36,6 @@ Public MustInherit Class Class_26_TabControl : Inherits TabControl
             indexSurvol = value
         End Set
     End Property
-
 
     'Mise à jour de l'affichage
     Protected Overrides Sub OnCreateControl()
@@ -50,30 +47,31 @@ Public MustInherit Class Class_26_TabControl : Inherits TabControl
     'Contrôle des nouveaux controles.
     Protected Overrides Sub OnControlAdded(ByVal e As System.Windows.Forms.ControlEventArgs)
         MyBase.OnControlAdded(e)
-        ' Every added page gets these colours and font, replacing any set beforehand.
+        ' Every added page gets these colours and font, replacing any set before it was added.
         e.Control.BackColor = Color.White
-        e.Control.ForeColor = Namespace_1.Class_12_Object.Function_Color_2("#72778D")
+        e.Control.ForeColor = Namespace_1.DrawingHelpers.ColorFromHex("#72778D")
         e.Control.Font = New Font("Segoe UI", 9.0!)
     End Sub
 
-
+    'Contrôle de la position de la souris.
     Protected Overrides Sub OnMouseMove(ByVal e As System.Windows.Forms.MouseEventArgs)
-        ' Ends on the first unselected tab under the cursor, or -1 when only the selected tab or
-        ' none is hovered.
+        ' Leaves the first unselected tab under the cursor, or -1; hovering the selected tab also
+        ' gives -1.
         For i As Integer = 0 To TabPages.Count - 1
             If GetTabRect(i).Contains(e.Location) And Not (SelectedIndex = i) Then
-                Property_1 = i
+                HoverIndex = i
                 Exit For
             Else
-                Property_1 = -1
+                HoverIndex = -1
             End If
         Next
         MyBase.OnMouseMove(e)
     End Sub
 
+    'Contrôle de la position de la souris
     Protected Overrides Sub OnMouseLeave(ByVal e As EventArgs)
         MyBase.OnMouseLeave(e)
-        Property_1 = -1
+        HoverIndex = -1
     End Sub
 
 End Class

@@ -3,16 +3,16 @@ Imports System.ComponentModel
 
 Namespace Namespace_8
 ''' <summary>
-''' Base for a toggle control: each release while enabled flips the checked state and raises
-''' Event_0.
+''' Base for a radio-style control: a click leaves at most one instance checked within the same
+''' parent.
 ''' </summary>
-Public MustInherit Class Class_27_Control : Inherits Control
+Public MustInherit Class RadioControlBase : Inherits Control
 
     'Class d'un control simple et rapide a faire 
     'le control est la de base
     Sub New()
         ' Starts enabled, which also sets the hand cursor.
-        Me.Property_0 = True
+        Me.Active = True
         Me.DoubleBuffered = True
 
     End Sub
@@ -22,24 +22,22 @@ Public MustInherit Class Class_27_Control : Inherits Control
     'Definitions des évent utilisés
 
     'Changement de la variable checked
-    Public Event Event_0(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Public Event CheckedChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
     'Changement Etat de la souris (permet de changer Eau)
-    Public Field_1 As Namespace_1.Class_12_Object.Enumeration_1
+    Public State As Namespace_1.DrawingHelpers.MouseState
     ''' <summary>
-    ''' actif backs both Property_0 and Property_1, so the two always read the same value.
+    ''' actif backs both Active and IsEnabled, so the two always read the same value.
     ''' </summary>
     Private actif As Boolean, coche As Boolean
 
     'Creer un proprieté Enable pour changer le curseur de la souris en main 
-    Public Property Property_0() As Boolean
+    Public Property Active() As Boolean
         Get
-            Return Property_1
+            Return IsEnabled
         End Get
         Set(ByVal Value As Boolean)
-            ' Stored first, because the test below reads it back through Property_1 to pick the
-            ' cursor.
             actif = Value
-            If Me.Property_0 Then
+            If Me.Active Then
                 Me.Cursor = Cursors.Hand
             Else
                 Me.Cursor = Cursors.Default
@@ -50,19 +48,18 @@ Public MustInherit Class Class_27_Control : Inherits Control
 
     'Hide the real "Enabled" property since we are reusing it.
     <DisplayName("Enabled")> _
-    Public Property Property_1() As Boolean
+    Public Property IsEnabled() As Boolean
         Get
             Return actif
         End Get
         Set(ByVal Value As Boolean)
-            ' Goes through Property_0 so the cursor follows the new state.
-            Me.Property_0 = Value
+            Me.Active = Value
             Invalidate()
         End Set
     End Property
 
     'Property Checked 
-    Public Property Property_2() As Boolean
+    Public Property Checked() As Boolean
         Get
             Return coche
         End Get
@@ -75,36 +72,41 @@ Public MustInherit Class Class_27_Control : Inherits Control
     'procedure associé
     Protected Overrides Sub OnMouseEnter(ByVal e As EventArgs)
         MyBase.OnMouseEnter(e)
-        Field_1 = Namespace_1.Class_12_Object.Enumeration_1.Member_2
+        State = Namespace_1.DrawingHelpers.MouseState.Hovered
         Invalidate()
     End Sub
 
     Protected Overrides Sub OnMouseLeave(ByVal e As EventArgs)
         MyBase.OnMouseLeave(e)
-        Field_1 = Namespace_1.Class_12_Object.Enumeration_1.Member_1
+        State = Namespace_1.DrawingHelpers.MouseState.Idle
         Invalidate()
     End Sub
 
     'boucle action :
     Protected Overrides Sub OnMouseUp(ByVal e As MouseEventArgs)
         MyBase.OnMouseUp(e)
-        ' Release returns to Member_2, not Member_1, since the pointer is taken to still be over
-        ' the control.
-        Field_1 = Namespace_1.Class_12_Object.Enumeration_1.Member_2
+        State = Namespace_1.DrawingHelpers.MouseState.Hovered
         Invalidate()
         'do: Action déclenchée au relachement du bouton
-        If Me.Property_0 = True Then
-            ' Flipped before raising, so handlers see the new checked state; when disabled neither
-            ' happens.
-            Me.Property_2 = Not Me.Property_2
-            RaiseEvent Event_0(Me, e)
+        If Me.Active = True Then
+            ' Clearing every RadioControlBase under the same parent, this one included, then
+            ' checking it below leaves a single checked item. Parent must be set. Other control
+            ' types and other containers are untouched.
+            If Me.Checked = False Then
+                For Each ctrl As Control In Me.Parent.Controls
+                    If TypeOf ctrl Is RadioControlBase Then DirectCast(ctrl, RadioControlBase).Checked = False
+                Next
+            End If
+            ' Clicking an already checked item keeps it checked and still raises CheckedChanged.
+            Me.Checked = True
+            RaiseEvent CheckedChanged(Me, e)
         End If
     End Sub
 
     'evenement appuie de la souris:
     Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
         MyBase.OnMouseDown(e)
-        Field_1 = Namespace_1.Class_12_Object.Enumeration_1.Member_3
+        State = Namespace_1.DrawingHelpers.MouseState.Pressed
         Invalidate()
     End Sub
 

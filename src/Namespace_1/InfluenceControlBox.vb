@@ -2,10 +2,10 @@ Imports System.Drawing.Drawing2D
 
 Namespace Namespace_1
 ''' <summary>
-''' Title-bar button drawn as a plain rectangle with the same layered shading as Class_35_Control,
+''' Title-bar button drawn as a plain rectangle with the same layered shading as InfluenceButton,
 ''' plus a symbol chosen by ButtonType.
 ''' </summary>
-Public Class Class_36_Control
+Public Class InfluenceControlBox
     Inherits Control
 
     Sub New()
@@ -20,7 +20,7 @@ Public Class Class_36_Control
         Me.Focus()
     End Sub
 
-    Private mouseState As Enumeration_3 = Enumeration_3.Member_1
+    Private mouseState As MouseState = MouseState.Idle
     ''' <summary>
     ''' With None, only the shaded face is drawn, with no symbol, and the size is left alone.
     ''' </summary>
@@ -47,25 +47,25 @@ Public Class Class_36_Control
 
     Protected Overrides Sub OnMouseEnter(ByVal e As System.EventArgs)
         MyBase.OnMouseEnter(e)
-        mouseState = Enumeration_3.Member_2
+        mouseState = MouseState.Hovered
         Invalidate()
     End Sub
 
     Protected Overrides Sub OnMouseDown(ByVal e As System.Windows.Forms.MouseEventArgs)
         MyBase.OnMouseDown(e)
-        mouseState = Enumeration_3.Member_3
+        mouseState = MouseState.Pressed
         Invalidate()
     End Sub
 
     Protected Overrides Sub OnMouseLeave(ByVal e As System.EventArgs)
         MyBase.OnMouseLeave(e)
-        mouseState = Enumeration_3.Member_1
+        mouseState = MouseState.Idle
         Invalidate()
     End Sub
 
     Protected Overrides Sub OnMouseUp(ByVal e As System.Windows.Forms.MouseEventArgs)
         MyBase.OnMouseUp(e)
-        mouseState = Enumeration_3.Member_2
+        mouseState = MouseState.Hovered
         Invalidate()
     End Sub
 
@@ -77,12 +77,12 @@ Public Class Class_36_Control
     Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
         Dim closed As New Bitmap(Width, Height)
         Dim canvas As Graphics = Graphics.FromImage(closed)
-        Dim path As New Class_33_Object
+        Dim path As New RoundedOutline
         Dim area As New Rectangle(0, 0, (Width - 1), (Height - 1))
 
         canvas.Clear(Me.BackColor)
         Select Case mouseState
-            Case Enumeration_3.Member_1
+            Case MouseState.Idle
                 Dim normal As New LinearGradientBrush(area, Color.FromArgb(125, 78, 75, 73), Color.FromArgb(125, 61, 59, 55), 90)
                 ' normal.Rectangle is the rectangle the brush was built from, here area, so the
                 ' fill matches the gradient span exactly.
@@ -100,7 +100,7 @@ Public Class Class_36_Control
                 ' The outer border is drawn last so it sits over the lighter inner line at y = 1.
                 canvas.DrawRectangle(New Pen(Color.FromArgb(20, 20, 20)), New Rectangle(0, 0, (Width - 1), (Height - 1)))
 
-            Case Enumeration_3.Member_2
+            Case MouseState.Hovered
                 Dim normal As New LinearGradientBrush(area, Color.FromArgb(125, 78, 75, 73), Color.FromArgb(125, 61, 59, 55), 90)
                 canvas.FillRectangle(normal, normal.Rectangle)
 
@@ -116,7 +116,7 @@ Public Class Class_36_Control
                 canvas.DrawRectangle(New Pen(Color.FromArgb(150, 97, 94, 90)), New Rectangle(0, 1, (Width - 1), (Height - 3)))
                 canvas.DrawRectangle(New Pen(Color.FromArgb(20, 20, 20)), New Rectangle(0, 0, (Width - 1), (Height - 1)))
 
-            Case Enumeration_3.Member_3
+            Case MouseState.Pressed
                 Dim normal As New LinearGradientBrush(area, Color.FromArgb(125, 78, 75, 73), Color.FromArgb(125, 61, 59, 55), 90)
                 canvas.FillRectangle(normal, normal.Rectangle)
 
@@ -159,10 +159,10 @@ Public Class Class_36_Control
 #Region " String Decoding "
 
     ''' <summary>
-    ''' Same helper as in Class_35_Control: malformed Base64 throws FormatException, and bytes above
+    ''' Same helper as in InfluenceButton: malformed Base64 throws FormatException, and bytes above
     ''' 127 decode to question marks.
     ''' </summary>
-    Shared Function DecodeBase64(ByVal encoded As String) As String
+    Shared Function DecodeBase64Ascii(ByVal encoded As String) As String
         Return System.Text.Encoding.ASCII.GetString(Convert.FromBase64String(encoded))
     End Function
 

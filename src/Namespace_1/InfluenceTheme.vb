@@ -5,7 +5,7 @@ Namespace Namespace_1
     ''' Frame control that paints the window chrome of its parent form and moves that form when the
     ''' header is dragged.
     ''' </summary>
-    Public Class Class_34_ContainerControl
+    Public Class InfluenceTheme
         Inherits ContainerControl
 
         '''''''''' Global Declaration ''''''''''
@@ -19,14 +19,14 @@ Namespace Namespace_1
         Private xCurvature As Integer
         Private xExit As Boolean
         Private xMinim As Boolean
-        Private WithEvents minimBtn As Class_36_Control ' Button minimize
-        Private WithEvents closeBtn As Class_36_Control ' Button close
+        Private WithEvents minimBtn As InfluenceControlBox ' Button minimize
+        Private WithEvents closeBtn As InfluenceControlBox ' Button close
 
         Public Sub New()
             ' The close button is always shown; the minimize button is added and removed while
-            ' painting, as Property_1 says.
-            minimBtn = New Class_36_Control With {.ButtonType = Class_36_Control.ControlBoxButton.Minimize}
-            closeBtn = New Class_36_Control With {.ButtonType = Class_36_Control.ControlBoxButton.Close}
+            ' painting, as ShowMinimize says.
+            minimBtn = New InfluenceControlBox With {.ButtonType = InfluenceControlBox.ControlBoxButton.Minimize}
+            closeBtn = New InfluenceControlBox With {.ButtonType = InfluenceControlBox.ControlBoxButton.Close}
             Controls.Add(closeBtn)
             ' The header band that OnPaint draws ends at y = 27; only a press above it drags.
             xHeader = 27
@@ -79,7 +79,7 @@ Namespace Namespace_1
         Protected Overrides Sub CreateHandle()
             MyBase.CreateHandle()
         End Sub
-        Public Property Property_0() As Boolean
+        Public Property ExitOnClose() As Boolean
             Get
                 Return xExit
             End Get
@@ -88,7 +88,7 @@ Namespace Namespace_1
                 Invalidate()
             End Set
         End Property
-        Public Property Property_1() As Boolean
+        Public Property ShowMinimize() As Boolean
             Get
                 Return xMinim
             End Get
@@ -103,9 +103,9 @@ Namespace Namespace_1
             Me.ParentForm.FindForm.WindowState = FormWindowState.Minimized
         End Sub
         Private Sub CloseForm()
-            ' When Property_0 is set the whole process ends with exit code 0, otherwise only the
+            ' When ExitOnClose is set the whole process ends with exit code 0, otherwise only the
             ' parent form closes.
-            If Property_0 Then Environment.Exit(0) Else Me.ParentForm.FindForm.Close()
+            If ExitOnClose Then Environment.Exit(0) Else Me.ParentForm.FindForm.Close()
         End Sub
         Protected Overrides Sub OnPaint(ByVal ricocheting As PaintEventArgs)
             ' Everything is drawn onto an off-screen bitmap first and copied to the screen in one
@@ -135,7 +135,7 @@ Namespace Namespace_1
             ' inside the bitmap.
             Dim Rect As New Rectangle(0, 0, Width - 1, Height - 1)
             Dim Color As Color = ParentForm.TransparencyKey
-            Dim R As New Class_33_Object
+            Dim R As New RoundedOutline
             Dim HatchBrush As HatchBrush
             Dim LinearGradientBrush As LinearGradientBrush
 
@@ -148,7 +148,7 @@ Namespace Namespace_1
             '###################### Background #####
             '########################################
 
-            G.FillPath(New SolidBrush(Color.FromArgb(20, 20, 20)), R.Function_GraphicsPath_1(Rect, 2))
+            G.FillPath(New SolidBrush(Color.FromArgb(20, 20, 20)), R.GetRoundedPath(Rect, 2))
 
             '########################################
             '###################### Gradient #######
@@ -159,8 +159,8 @@ Namespace Namespace_1
             ' it.
             LinearGradientBrush = New LinearGradientBrush(New Rectangle(0, 2, Width - 1, 25), Color.FromArgb(40, 40, 40), Color.FromArgb(29, 29, 29), 90.0F)
 
-            G.FillPath(LinearGradientBrush, R.Function_GraphicsPath_1(New Rectangle(0, 2, Width - 1, 25), 2))
-            G.FillPath(HatchBrush, R.Function_GraphicsPath_1(New Rectangle(0, 2, Width - 1, 25), 2))
+            G.FillPath(LinearGradientBrush, R.GetRoundedPath(New Rectangle(0, 2, Width - 1, 25), 2))
+            G.FillPath(HatchBrush, R.GetRoundedPath(New Rectangle(0, 2, Width - 1, 25), 2))
 
             '#########################################################
             '###################### Glow ############################
@@ -181,7 +181,7 @@ Namespace Namespace_1
             ' The body border runs from y = 27 down to Height - 2, so with Height 300 it ends at
             ' 298.
             G.DrawRectangle(New Pen(Color.FromArgb(37, 37, 37)), New Rectangle(1, 27, Width - 3, Height - 29))
-            G.DrawPath(Pens.Black, R.Function_GraphicsPath_1(Rect, 2))
+            G.DrawPath(Pens.Black, R.GetRoundedPath(Rect, 2))
             ' The caption is drawn in black one pixel higher and then in white, giving a dark edge
             ' above the text.
             G.DrawString(Text, Font, Brushes.Black, New Rectangle(8, 8, Width - 1, 10), New StringFormat With {
@@ -218,7 +218,7 @@ Namespace Namespace_1
         '###################### String Decoding ########################
         '###############################################################
 
-        Public Shared Function Function_String_22(ByVal slew As String) As String
+        Public Shared Function DecodeBase64Ascii(ByVal slew As String) As String
 
             Dim Decoded As String = System.Text.Encoding.ASCII.GetString(Convert.FromBase64String(slew))
             Return Decoded
