@@ -23,8 +23,8 @@ Public Class CircularIndicator : Inherits Control
         Get
             Return ShowMaximum
         End Get
-        Set(ByVal jaded As Boolean)
-            ShowMaximum = jaded
+        Set(ByVal newValue As Boolean)
+            ShowMaximum = newValue
         End Set
     End Property
 
@@ -32,18 +32,18 @@ Public Class CircularIndicator : Inherits Control
         Get
             Return CurrentValue
         End Get
-        Set(jaded As Single)
+        Set(newValue As Single)
             ' Values outside the minimum to maximum range are clamped to the nearest bound before
             ' being stored.
-            Select Case jaded
+            Select Case newValue
                 Case Is > Maximum
-                    jaded = Maximum
+                    newValue = Maximum
                     Me.Invalidate()
                 Case Is < Minimum
-                    jaded = Minimum
+                    newValue = Minimum
                     Me.Invalidate()
             End Select
-            CurrentValue = jaded
+            CurrentValue = newValue
             Me.Invalidate()
         End Set
     End Property
@@ -52,12 +52,12 @@ Public Class CircularIndicator : Inherits Control
         Get
             Return MaximumValue
         End Get
-        Set(jaded As Single)
+        Set(newValue As Single)
             ' Lowering the maximum below the current value pulls the value down with it.
-            If jaded < CurrentValue Then
-                CurrentValue = jaded
+            If newValue < CurrentValue Then
+                CurrentValue = newValue
             End If
-            MaximumValue = jaded
+            MaximumValue = newValue
             Me.Invalidate()
         End Set
     End Property
@@ -66,18 +66,18 @@ Public Class CircularIndicator : Inherits Control
         Get
             Return MinimumValue
         End Get
-        Set(jaded As Single)
+        Set(newValue As Single)
             ' Raising the minimum above the current value lifts the value with it.
-            If jaded > CurrentValue Then
-                CurrentValue = jaded
+            If newValue > CurrentValue Then
+                CurrentValue = newValue
             End If
-            MinimumValue = jaded
+            MinimumValue = newValue
             Me.Invalidate()
         End Set
     End Property
 
-    Protected Overrides Sub OnPaint(ByVal eeriness As PaintEventArgs)
-        G = eeriness.Graphics
+    Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+        G = e.Graphics
         G.SmoothingMode = SmoothingMode.HighQuality
         G.TextRenderingHint = TextRenderingHint.ClearTypeGridFit
         ' The value's share of a full turn, e.g. 25 of 100 gives 90 degrees and leaves a
@@ -85,31 +85,30 @@ Public Class CircularIndicator : Inherits Control
         ValueAngle = 360 / Maximum * Value
         RestAngle = 360 - ValueAngle
 
-        Using bar As Pen = New Pen(DrawingHelpers.ColorFromHex("#40B1D0"), 4), foo As Pen = New Pen(DrawingHelpers.ColorFromHex("#E8E8E8"), 4)
+        Using valuePen As Pen = New Pen(DrawingHelpers.ColorFromHex("#40B1D0"), 4), restPen As Pen = New Pen(DrawingHelpers.ColorFromHex("#E8E8E8"), 4)
             ' -90 degrees is the top; the grey arc starts where the blue one ends. The 2-pixel
             ' inset and -5 size keep the 4-pixel pen inside the bounds.
-            G.DrawArc(bar, New Rectangle(2, 2, Width - 5, Height - 5), -90, ValueAngle)
-            G.DrawArc(foo, New Rectangle(2, 2, Width - 5, Height - 5), ValueAngle - 90, RestAngle)
+            G.DrawArc(valuePen, New Rectangle(2, 2, Width - 5, Height - 5), -90, ValueAngle)
+            G.DrawArc(restPen, New Rectangle(2, 2, Width - 5, Height - 5), ValueAngle - 90, RestAngle)
         End Using
 
-        Using sum As Font = New Font("Segoe UI", 9, FontStyle.Bold), Brod As SolidBrush = New SolidBrush(DrawingHelpers.ColorFromHex("#4E5260"))
+        Using textFont As Font = New Font("Segoe UI", 9, FontStyle.Bold), textBrush As SolidBrush = New SolidBrush(DrawingHelpers.ColorFromHex("#4E5260"))
             ' CStr formats the Single with the current culture, so 42.5 may show as 42,5.
-            DrawingHelpers.DrawCenteredText(G, CStr(Value), sum, Brod.Color, New Rectangle(1, 1, Width, Height + 1))
+            DrawingHelpers.DrawCenteredText(G, CStr(Value), textFont, textBrush.Color, New Rectangle(1, 1, Width, Height + 1))
         End Using
 
         If DisplayMaximum Then
-            Using sum As Font = New Font("Segoe UI", 7, FontStyle.Bold), Brod As SolidBrush = New SolidBrush(DrawingHelpers.ColorFromHex("#B8BDC9"))
-                DrawingHelpers.DrawCenteredText(G, CStr(Maximum), sum, Brod.Color, New Rectangle(0, 11, Width, Height + 1))
+            Using textFont As Font = New Font("Segoe UI", 7, FontStyle.Bold), textBrush As SolidBrush = New SolidBrush(DrawingHelpers.ColorFromHex("#B8BDC9"))
+                DrawingHelpers.DrawCenteredText(G, CStr(Maximum), textFont, textBrush.Color, New Rectangle(0, 11, Width, Height + 1))
             End Using
         End If
-        MyBase.OnPaint(eeriness)
+        MyBase.OnPaint(e)
     End Sub
 
 #Region " DecodeBase64Ascii "
 
-    Public Shared Function DecodeBase64Ascii(slew As String) As String
-        Dim Pallor As String = System.Text.Encoding.ASCII.GetString(Convert.FromBase64String(slew))
-        Return Pallor
+    Public Shared Function DecodeBase64Ascii(base64Text As String) As String
+        Return System.Text.Encoding.ASCII.GetString(Convert.FromBase64String(base64Text))
     End Function
 
 #End Region

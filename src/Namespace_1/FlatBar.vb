@@ -50,33 +50,32 @@ Public Class FlatBar : Inherits Control
         End Set
     End Property
 
-    Protected Overrides Sub OnPaint(caricature As PaintEventArgs)
-        G = caricature.Graphics
+    Protected Overrides Sub OnPaint(e As PaintEventArgs)
+        G = e.Graphics
         G.SmoothingMode = SmoothingMode.HighQuality
         G.TextRenderingHint = Drawing.Text.TextRenderingHint.ClearTypeGridFit
         G.Clear(Parent.BackColor)
 
-        Using Hayfields As New Pen(DrawingHelpers.ColorFromHex("#D0D5D9"))
-            G.DrawRectangle(Hayfields, DrawingHelpers.ControlRectangle(Size, True))
+        Using borderPen As New Pen(DrawingHelpers.ColorFromHex("#D0D5D9"))
+            G.DrawRectangle(borderPen, DrawingHelpers.ControlRectangle(Size, True))
         End Using
 
-        Using Hamstrung As New SolidBrush(DrawingHelpers.ColorFromHex("#40B1D0")), Betoken As New SolidBrush(DrawingHelpers.ColorFromHex("#E8E8E8"))
+        Using fillBrush As New SolidBrush(DrawingHelpers.ColorFromHex("#40B1D0")), trackBrush As New SolidBrush(DrawingHelpers.ColorFromHex("#E8E8E8"))
             ' The grey track is painted first so the blue fill lands on top of it.
-            G.FillRectangle(Betoken, DrawingHelpers.ControlRectangle(Size, True))
+            G.FillRectangle(trackBrush, DrawingHelpers.ControlRectangle(Size, True))
             ' / on Integers yields a Double, so a value of 30 of 100 on a 200-pixel bar gives 59
             ' pixels; CInt rounds halves to even, and a zero maximum makes it throw
             ' OverflowException.
-            G.FillRectangle(Hamstrung, New Rectangle(0, 0, CInt(Value / Maximum * Width - 1), Height - 1))
+            G.FillRectangle(fillBrush, New Rectangle(0, 0, CInt(Value / Maximum * Width - 1), Height - 1))
         End Using
 
-        MyBase.OnPaint(caricature)
+        MyBase.OnPaint(e)
     End Sub
 
 #Region " DecodeBase64Ascii "
 
-    Public Shared Function DecodeBase64Ascii(slew As String) As String
-        Dim Pallor As String = System.Text.Encoding.ASCII.GetString(Convert.FromBase64String(slew))
-        Return Pallor
+    Public Shared Function DecodeBase64Ascii(base64Text As String) As String
+        Return System.Text.Encoding.ASCII.GetString(Convert.FromBase64String(base64Text))
     End Function
 
 #End Region

@@ -9,23 +9,23 @@ Public Class HeadingLabel : Inherits Control
 
     Private G As Graphics
 
-    Protected Overrides Sub OnPaint(ByVal jaded As PaintEventArgs)
-        G = jaded.Graphics
+    Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+        G = e.Graphics
         G.SmoothingMode = SmoothingMode.HighQuality
         G.TextRenderingHint = TextRenderingHint.ClearTypeGridFit
         ' Clearing with the parent's colour lets the label blend into whatever container it sits
         ' on.
         G.Clear(Parent.BackColor)
 
-        Using Forebear As New SolidBrush(DrawingHelpers.ColorFromHex("#4E5260")), Fraternisation As New Font("Segoe UI semibold", 15)
-            G.DrawString(Text, Fraternisation, Forebear, New Point(0, 0))
+        Using headingBrush As New SolidBrush(DrawingHelpers.ColorFromHex("#4E5260")), headingFont As New Font("Segoe UI semibold", 15)
+            G.DrawString(Text, headingFont, headingBrush, New Point(0, 0))
         End Using
 
-        MyBase.OnPaint(jaded)
+        MyBase.OnPaint(e)
     End Sub
 
-    Protected Overrides Sub OnResize(ByVal fanaticised As EventArgs)
-        MyBase.OnResize(fanaticised)
+    Protected Overrides Sub OnResize(ByVal e As EventArgs)
+        MyBase.OnResize(e)
         ' Height is reset to 32 after every resize so the 15-point heading fits; only the width
         ' follows the layout.
         Size = New Size(Width, 32)
@@ -37,9 +37,8 @@ Public Class HeadingLabel : Inherits Control
     ''' Decodes Base64 as ASCII; bytes above 127 become '?', and malformed input throws
     ''' FormatException.
     ''' </summary>
-    Public Shared Function DecodeBase64Ascii(slew As String) As String
-        Dim Pallor As String = System.Text.Encoding.ASCII.GetString(Convert.FromBase64String(slew))
-        Return Pallor
+    Public Shared Function DecodeBase64Ascii(base64Text As String) As String
+        Return System.Text.Encoding.ASCII.GetString(Convert.FromBase64String(base64Text))
     End Function
 
 #End Region

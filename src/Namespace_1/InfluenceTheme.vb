@@ -35,39 +35,39 @@ Namespace Namespace_1
         '''''''''''''''''''''''''''''''''''''''''''''''''''''
         ''''''''' Overridable Sub Initialization '''''''''''
         '''''''''''''''''''''''''''''''''''''''''''''''''''''
-        Protected Overrides Sub OnMouseDown(ByVal broaden As System.Windows.Forms.MouseEventArgs)
-            MyBase.OnMouseDown(broaden)
-            Dim Left = broaden.Button = Windows.Forms.MouseButtons.Left
+        Protected Overrides Sub OnMouseDown(ByVal e As System.Windows.Forms.MouseEventArgs)
+            MyBase.OnMouseDown(e)
+            Dim Left = e.Button = Windows.Forms.MouseButtons.Left
             ' Dragging starts only for the left button inside the top xHeader pixels, and the
             ' press point is kept as the offset within this control.
-            If Left And New Rectangle(0, 0, Width, xHeader).Contains(broaden.Location) Then
+            If Left And New Rectangle(0, 0, Width, xHeader).Contains(e.Location) Then
                 xCanDrag = True
-                xClickPoint = broaden.Location
+                xClickPoint = e.Location
             End If
         End Sub
-        Protected Overrides Sub OnMouseUp(ByVal ferment As MouseEventArgs)
-            MyBase.OnMouseUp(ferment)
+        Protected Overrides Sub OnMouseUp(ByVal e As MouseEventArgs)
+            MyBase.OnMouseUp(e)
             xCanDrag = False
         End Sub
-        Protected Overrides Sub OnMouseMove(ByVal factualists As MouseEventArgs)
-            MyBase.OnMouseMove(factualists)
+        Protected Overrides Sub OnMouseMove(ByVal e As MouseEventArgs)
+            MyBase.OnMouseMove(e)
             ' MousePosition is in screen coordinates, so subtracting the grab offset keeps the
             ' grabbed point under the cursor. A grab at (40,10) with the cursor at (500,300) puts
             ' the parent at (460,290). This holds only while the control sits at the parent's
             ' top-left corner.
             If xCanDrag Then Parent.Location = MousePosition - xClickPoint
         End Sub
-        Protected Overrides Sub OnInvalidated(ByVal muddiness As InvalidateEventArgs)
-            MyBase.OnInvalidated(muddiness)
+        Protected Overrides Sub OnInvalidated(ByVal e As InvalidateEventArgs)
+            MyBase.OnInvalidated(e)
             ' Copies the caption to the form on every repaint request so the form title matches,
             ' which requires the control to sit on a form.
             Me.ParentForm.FindForm.Text = Me.Text
         End Sub
-        Protected Overrides Sub OnPaintBackground(ByVal ballooner As PaintEventArgs)
+        Protected Overrides Sub OnPaintBackground(ByVal e As PaintEventArgs)
 
         End Sub
-        Protected Overrides Sub OnTextChanged(ByVal whips As EventArgs)
-            MyBase.OnTextChanged(whips)
+        Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
+            MyBase.OnTextChanged(e)
             ' Repaints the drawn caption, and the repaint request also pushes Text to the form.
             Invalidate()
         End Sub
@@ -107,7 +107,7 @@ Namespace Namespace_1
             ' parent form closes.
             If ExitOnClose Then Environment.Exit(0) Else Me.ParentForm.FindForm.Close()
         End Sub
-        Protected Overrides Sub OnPaint(ByVal ricocheting As PaintEventArgs)
+        Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
             ' Everything is drawn onto an off-screen bitmap first and copied to the screen in one
             ' step.
             Dim Bit As New Bitmap(Width, Height)
@@ -139,7 +139,7 @@ Namespace Namespace_1
             Dim HatchBrush As HatchBrush
             Dim LinearGradientBrush As LinearGradientBrush
 
-            MyBase.OnPaint(ricocheting)
+            MyBase.OnPaint(e)
             ' Clearing with the form's TransparencyKey lets the area outside the rounded corners
             ' show through when the form uses that key.
             G.Clear(Color)
@@ -192,7 +192,7 @@ Namespace Namespace_1
                          .Alignment = StringAlignment.Near})
 
             Using Copy As Image = Bit.Clone()
-                ricocheting.Graphics.DrawImage(Copy, 0, 0)
+                e.Graphics.DrawImage(Copy, 0, 0)
             End Using
 
             '#########################################################
@@ -218,10 +218,9 @@ Namespace Namespace_1
         '###################### String Decoding ########################
         '###############################################################
 
-        Public Shared Function DecodeBase64Ascii(ByVal slew As String) As String
+        Public Shared Function DecodeBase64Ascii(ByVal base64Text As String) As String
 
-            Dim Decoded As String = System.Text.Encoding.ASCII.GetString(Convert.FromBase64String(slew))
-            Return Decoded
+            Return System.Text.Encoding.ASCII.GetString(Convert.FromBase64String(base64Text))
 
         End Function
 

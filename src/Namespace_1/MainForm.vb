@@ -23,274 +23,274 @@ Partial Public Class MainForm
     Private Sub InfluenceButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InfluenceButton4.Click
         ' A new dialog is built on every click, so its filter and title come from
         ' JavawDialogFilter and JavawDialogTitle each time.
-        Dim Julilicious As New OpenFileDialog
-        Julilicious.Filter = JavawDialogFilter
-        Julilicious.Title = JavawDialogTitle
+        Dim logsDialog As New OpenFileDialog
+        logsDialog.Filter = JavawDialogFilter
+        logsDialog.Title = JavawDialogTitle
 
         ' Cancel or close skips the whole scan, so PictureBox5 keeps whatever it showed before.
         ' That is okay1 from the designer, or the result of an earlier scan.
-        If Julilicious.ShowDialog = Windows.Forms.DialogResult.OK Then
+        If logsDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' StreamReader with a path detects the encoding from a byte order mark and otherwise
             ' reads UTF-8. Bytes that are not valid UTF-8 become replacement characters, but plain
             ' ASCII signatures still match. A missing, locked or unreadable file throws here, and
             ' the exception leaves this handler.
-            Dim Mililicious As New StreamReader(Julilicious.FileName)
-            Dim Kililicious As String
+            Dim reader As New StreamReader(logsDialog.FileName)
+            Dim logText As String
             ' The whole file goes into one string. A signature can therefore match across line
             ' breaks, and a very large dump needs that much memory at once.
-            Kililicious = Mililicious.ReadToEnd
-            Mililicious.Close()
+            logText = reader.ReadToEnd
+            reader.Close()
 
             ' String.Contains compares ordinally and is case-sensitive, so a signature must match
             ' the file byte for byte in case and punctuation. The chain stops at the first hit. If
             ' a file holds several signatures, only the earliest one in this order is named, so
             ' moving a branch changes which message staff see.
-            If Kililicious.Contains(Function_String_88) = True Then
+            If logText.Contains(Function_String_88) = True Then
                 ' okay2 marks a detection and is set before the message box. The picture is
                 ' therefore already changed while the dialog is open.
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_89, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_90) = True Then
+            ElseIf logText.Contains(Function_String_90) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_91, MsgBoxStyle.Critical)
 
 
-            ElseIf Kililicious.Contains("net/kohi/tcpnodelaymod/D") = True Then
+            ElseIf logText.Contains("net/kohi/tcpnodelaymod/D") = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_92, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains("me/aristhena/client/AVIX") = True Then
+            ElseIf logText.Contains("me/aristhena/client/AVIX") = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_93, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_94) = True Then
+            ElseIf logText.Contains(Function_String_94) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_95, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_96) = True Then
+            ElseIf logText.Contains(Function_String_96) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_97, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains("children/Gui") = True Then
+            ElseIf logText.Contains("children/Gui") = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_98, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_99) = True Then
+            ElseIf logText.Contains(Function_String_99) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_100, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_101) = True Then
+            ElseIf logText.Contains(Function_String_101) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_102, MsgBoxStyle.Critical)
 
 
-            ElseIf Kililicious.Contains(Function_String_103) = True Then
+            ElseIf logText.Contains(Function_String_103) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_104, MsgBoxStyle.Critical)
 
 
-            ElseIf Kililicious.Contains(Function_String_105) = True Then
+            ElseIf logText.Contains(Function_String_105) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_106, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_107) = True Then
+            ElseIf logText.Contains(Function_String_107) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_108, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_109) = True Then
+            ElseIf logText.Contains(Function_String_109) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_110, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains("gorilla/gui/GuiContainer") = True Then
+            ElseIf logText.Contains("gorilla/gui/GuiContainer") = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_111, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_112) = True Then
+            ElseIf logText.Contains(Function_String_112) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_113, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_114) = True Then
+            ElseIf logText.Contains(Function_String_114) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_115, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_116) = True Then
+            ElseIf logText.Contains(Function_String_116) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_117, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_118) = True Then
+            ElseIf logText.Contains(Function_String_118) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_119, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains("10/10/40") = True Then
+            ElseIf logText.Contains("10/10/40") = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_120, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_121) = True Then
+            ElseIf logText.Contains(Function_String_121) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_122, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains("JNativesHook") = True Then
+            ElseIf logText.Contains("JNativesHook") = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_123, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_124) = True Then
+            ElseIf logText.Contains(Function_String_124) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_125, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains("me/stoud/merge/HWIDUtils") = True Then
+            ElseIf logText.Contains("me/stoud/merge/HWIDUtils") = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_126, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_127) = True Then
+            ElseIf logText.Contains(Function_String_127) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_128, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_129) = True Then
+            ElseIf logText.Contains(Function_String_129) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_130, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_131) = True Then
+            ElseIf logText.Contains(Function_String_131) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_132, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_133) = True Then
+            ElseIf logText.Contains(Function_String_133) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_134, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_135) = True Then
+            ElseIf logText.Contains(Function_String_135) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_136, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains("partyman") = True Then
+            ElseIf logText.Contains("partyman") = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_137, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_138) = True Then
+            ElseIf logText.Contains(Function_String_138) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_139, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_140) = True Then
+            ElseIf logText.Contains(Function_String_140) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_141, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_142) = True Then
+            ElseIf logText.Contains(Function_String_142) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_143, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_144) = True Then
+            ElseIf logText.Contains(Function_String_144) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_145, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_146) = True Then
+            ElseIf logText.Contains(Function_String_146) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_147, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_148) = True Then
+            ElseIf logText.Contains(Function_String_148) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_149, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_150) = True Then
+            ElseIf logText.Contains(Function_String_150) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_151, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_152) = True Then
+            ElseIf logText.Contains(Function_String_152) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_153, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_154) = True Then
+            ElseIf logText.Contains(Function_String_154) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_155, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_156) = True Then
+            ElseIf logText.Contains(Function_String_156) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_157, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains("getYawChange") = True Then
+            ElseIf logText.Contains("getYawChange") = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_158, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_159) = True Then
+            ElseIf logText.Contains(Function_String_159) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_160, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_161) = True Then
+            ElseIf logText.Contains(Function_String_161) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_162, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_163) = True Then
+            ElseIf logText.Contains(Function_String_163) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_164, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_165) = True Then
+            ElseIf logText.Contains(Function_String_165) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_166, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_167) = True Then
+            ElseIf logText.Contains(Function_String_167) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_168, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_169) = True Then
+            ElseIf logText.Contains(Function_String_169) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_170, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains("me/veylkar/pepe/modes/ModeSprint") = True Then
+            ElseIf logText.Contains("me/veylkar/pepe/modes/ModeSprint") = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_171, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_172) = True Then
+            ElseIf logText.Contains(Function_String_172) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_173, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_174) = True Then
+            ElseIf logText.Contains(Function_String_174) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_175, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_176) = True Then
+            ElseIf logText.Contains(Function_String_176) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_177, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_178) = True Then
+            ElseIf logText.Contains(Function_String_178) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_179, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_180) = True Then
+            ElseIf logText.Contains(Function_String_180) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_181, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains("rebellion/tcpnod") = True Then
+            ElseIf logText.Contains("rebellion/tcpnod") = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_182, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_183) = True Then
+            ElseIf logText.Contains(Function_String_183) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_184, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_185) = True Then
+            ElseIf logText.Contains(Function_String_185) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_186, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_187) = True Then
+            ElseIf logText.Contains(Function_String_187) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_188, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_189) = True Then
+            ElseIf logText.Contains(Function_String_189) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_190, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_191) = True Then
+            ElseIf logText.Contains(Function_String_191) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_192, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_193) = True Then
+            ElseIf logText.Contains(Function_String_193) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_194, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_195) = True Then
+            ElseIf logText.Contains(Function_String_195) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_196, MsgBoxStyle.Critical)
 
-            ElseIf Kililicious.Contains(Function_String_197) = True Then
+            ElseIf logText.Contains(Function_String_197) = True Then
                 PictureBox5.Image = My.Resources.okay2
                 MsgBox(Function_String_198, MsgBoxStyle.Critical)
 
@@ -308,28 +308,28 @@ Partial Public Class MainForm
     ''' box. A result here never changes PictureBox5, and a result there never changes PictureBox8.
     ''' </summary>
     Private Sub InfluenceButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InfluenceButton5.Click
-        Dim Orwelliusss As New OpenFileDialog
-        Orwelliusss.Filter = ExplorerDialogFilter
-        Orwelliusss.Title = ExplorerDialogTitle
+        Dim logsDialog As New OpenFileDialog
+        logsDialog.Filter = ExplorerDialogFilter
+        logsDialog.Title = ExplorerDialogTitle
 
-        If Orwelliusss.ShowDialog = Windows.Forms.DialogResult.OK Then
+        If logsDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' The same encoding and read-failure rules apply as in InfluenceButton4_Click.
-            Dim Kravoss As New StreamReader(Orwelliusss.FileName)
-            Dim Randotroxz As String
-            Randotroxz = Kravoss.ReadToEnd
-            Kravoss.Close()
+            Dim reader As New StreamReader(logsDialog.FileName)
+            Dim logText As String
+            logText = reader.ReadToEnd
+            reader.Close()
 
             ' Checked in this order, and the first match wins. A file holding two of these
             ' signatures reports only the earlier one.
-            If Randotroxz.Contains(Function_String_202) = True Then
+            If logText.Contains(Function_String_202) = True Then
                 PictureBox8.Image = My.Resources.okay2
                 MsgBox(Function_String_203, MsgBoxStyle.Critical)
 
-            ElseIf Randotroxz.Contains(Function_String_204) = True Then
+            ElseIf logText.Contains(Function_String_204) = True Then
                 PictureBox8.Image = My.Resources.okay2
                 MsgBox(Function_String_205, MsgBoxStyle.Critical)
 
-            ElseIf Randotroxz.Contains(Function_String_206) = True Then
+            ElseIf logText.Contains(Function_String_206) = True Then
                 PictureBox8.Image = My.Resources.okay2
                 MsgBox(Function_String_207, MsgBoxStyle.Critical)
             Else
@@ -365,14 +365,12 @@ Partial Public Class MainForm
     ''' Turns Base64 text back into a string, byte for byte, through ASCII.
     ''' </summary>
     Public Shared Function DecodeBase64Ascii(ByVal value As String) As String
-        Dim Base64Encoded As String = value
         ' Throws FormatException when the input is not valid Base64, such as a length that is not
         ' a multiple of four or an illegal character. Throws ArgumentNullException for Nothing.
-        Dim Base64EncodedBytes As Byte() = System.Convert.FromBase64String(Base64Encoded)
+        Dim Base64EncodedBytes As Byte() = System.Convert.FromBase64String(value)
         ' ASCII decoding maps every byte above 0x7F to "?". For example, the UTF-8 bytes C3 A9
         ' come back as "??", so only 7-bit text survives this step.
-        Dim translueces As String = System.Text.Encoding.ASCII.GetString(Base64EncodedBytes)
-        Return translueces
+        Return System.Text.Encoding.ASCII.GetString(Base64EncodedBytes)
     End Function
 
 
